@@ -1,0 +1,65 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EnglishEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmd_Print As System.Windows.Forms.Button
+    Friend WithEvents cmd_Graph As System.Windows.Forms.Button
+    Friend WithEvents cmd_List As System.Windows.Forms.Button
+    Friend WithEvents cmd_RightP As System.Windows.Forms.Button
+    Friend WithEvents cmd_LeftP As System.Windows.Forms.Button
+    Friend WithEvents cmd_Left As System.Windows.Forms.Button
+    Friend WithEvents cmd_Right As System.Windows.Forms.Button
+    Friend WithEvents dtp_SetStartTime_T As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_SetStartTime_D As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lab_SetStartTime_H As System.Windows.Forms.Label
+    Friend WithEvents lab_Mlti10 As System.Windows.Forms.Label
+    Friend WithEvents lab_Mlti9 As System.Windows.Forms.Label
+    Friend WithEvents lab_Mlti10_H As System.Windows.Forms.Label
+    Friend WithEvents lab_Mlti9_H As System.Windows.Forms.Label
+    Friend WithEvents GrB_List As System.Windows.Forms.GroupBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents cmd_Search_L As System.Windows.Forms.Button
+    Friend WithEvents dtp_SearchDate_T As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_SearchDate_D As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lab_EndTime_H As System.Windows.Forms.Label
+    Friend WithEvents lab_Sampling_H As System.Windows.Forms.Label
+    Friend WithEvents lab_StartTime_H As System.Windows.Forms.Label
+    Friend WithEvents lab_FileMemo_H As System.Windows.Forms.Label
+    Friend WithEvents lab_LogCnt_H As System.Windows.Forms.Label
+    Friend WithEvents txt_EndTime As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Sampling As System.Windows.Forms.TextBox
+    Friend WithEvents txt_StartTime As System.Windows.Forms.TextBox
+    Friend WithEvents txt_FileMemo As System.Windows.Forms.TextBox
+    Friend WithEvents txt_LogCnt As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Memo As System.Windows.Forms.TextBox
+    Friend WithEvents GrB_State As System.Windows.Forms.GroupBox
+    Friend WithEvents pic_State As System.Windows.Forms.PictureBox
+    Friend WithEvents lab_OFF_H As System.Windows.Forms.Label
+    Friend WithEvents lab_RUN_C As System.Windows.Forms.Label
+    Friend WithEvents lab_WARNING_C As System.Windows.Forms.Label
+    Friend WithEvents lab_RUN_H As System.Windows.Forms.Label
+    Friend WithEvents lab_ALARM_C As System.Windows.Forms.Label
+    Friend WithEvents lab_WARNING_H As System.Windows.Forms.Label
+    Friend WithEvents lab_STOP_C As System.Windows.Forms.Label
+    Friend WithEvents lab_ALARM_H As System.Windows.Forms.Label
+    Friend WithEvents lab_OFF_C As System.Windows.Forms.Label
+    Friend WithEvents lab_STOP_H As System.Windows.Forms.Label
+    Friend WithEvents GrB_Select_G As System.Windows.Forms.GroupBox
+    Friend WithEvents cmd_ComBef_G As System.Windows.Forms.Button
+    Friend WithEvents cmd_ComNext_G As System.Windows.Forms.Button
+    Friend WithEvents cmd_DataBef_G As System.Windows.Forms.Button
+    Friend WithEvents cmd_DataNext_G As System.Windows.Forms.Button
+    Friend WithEvents lab_State As System.Windows.Forms.Label
+    Friend WithEvents lab_State_H As System.Windows.Forms.Label
+    Friend WithEvents GrB_Select_L As System.Windows.Forms.GroupBox
+    Friend WithEvents cmd_ComBef_L As System.Windows.Forms.Button
+    Friend WithEvents cmd_AlarmBef_L As System.Windows.Forms.Button
+    Friend WithEvents cmd_ComNext_L As System.Windows.Forms.Button
+    Friend WithEvents cmd_AlarmNext_L As System.Windows.Forms.Button
+    Friend WithEvents GrB_RC As System.Windows.Forms.GroupBox
+    Friend WithEvents pnl_RC As System.Windows.Forms.Panel
+    Friend WithEvents TSM_Init_RC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_Disp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_Disp_RC As System.Windows.Forms.ToolStripMenuItem
+
+End Class
