@@ -427,7 +427,7 @@ Partial Public Class Form1
                 End If
 
                 'R/C編集データ更新
-                If g_RCDispKind = enmRCDispKind.ListData Then
+                If g_RCDispKind = enmRCDispKind.Auto Then
                     With g_RCEditData(iNum)
                         .blnUseFlg = True
                         .datStartTime = RCWork(intCnt).StartPoint.datTime
@@ -451,7 +451,7 @@ Partial Public Class Form1
                 ' Redraws as list data only while a pattern is active.
                 If g_RCType <> enmPtnNo.None Then
                     Me.Refresh()
-                    GraphMove("", enmRCDispKind.ListData)
+                    GraphMove("", enmRCDispKind.Auto)
                 End If
             End If
         End If
@@ -467,14 +467,14 @@ Partial Public Class Form1
         use_dlg.ShowDialog(Me)
         If use_dlg.DialogResult = Windows.Forms.DialogResult.OK Then
             Me.Refresh()
-            GraphMove("", enmRCDispKind.EditData)
+            GraphMove("", enmRCDispKind.Edit)
         End If
     End Sub
 
     Private Sub cmd_RCEditClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_RCEditClear.Click
         ' Confirmation is asked only when edited ranges are on screen, and Cancel is the default
         ' button. Switching to list data then replaces them on the graph.
-        If g_RCDispKind = enmRCDispKind.EditData Then
+        If g_RCDispKind = enmRCDispKind.Edit Then
             If MessageBox.Show(CStr(rm.getString("T_EDIT_CLEAR")), CStr(rm.getString("TAITL")),
                MessageBoxButtons.OKCancel, MessageBoxIcon.Question,
                MessageBoxDefaultButton.Button2) = DialogResult.Cancel Then
@@ -482,7 +482,7 @@ Partial Public Class Form1
             End If
         End If
         Me.Refresh()
-        GraphMove("", enmRCDispKind.ListData)
+        GraphMove("", enmRCDispKind.Auto)
     End Sub
 
 #End Region
@@ -502,7 +502,7 @@ Partial Public Class Form1
         ' beforehand.
         If I = 0 Then   '最初のデータ
             StaPointCnt(iState) += 1
-            If dView(I).Item(g_sColName(AC.STATUS)).ToString().EndsWith(" ") Then
+            If dView(I).Item(g_sColName(DataCol.Sta)).ToString().EndsWith(" ") Then
                 StaPoints(iState)(K).intStartX = Points(I).X
             Else
                 StaPoints(iState)(K).intStartX = 0
@@ -518,7 +518,7 @@ Partial Public Class Form1
                 StaPointCnt(iState) += 1
                 ' With a trailing-space status the old segment closes at the previous point,
                 ' otherwise at this point.
-                If dView(I).Item(g_sColName(AC.STATUS)).ToString().EndsWith(" ") Then
+                If dView(I).Item(g_sColName(DataCol.Sta)).ToString().EndsWith(" ") Then
                     StaPoints(iStateOld)(KK).intEndX = Points(I - 1).X
                 Else
                     StaPoints(iStateOld)(KK).intEndX = Points(I).X
@@ -528,7 +528,7 @@ Partial Public Class Form1
 
                 bolChange = True
             Else
-                If dView(I).Item(g_sColName(AC.STATUS)).ToString().EndsWith(" ") Then
+                If dView(I).Item(g_sColName(DataCol.Sta)).ToString().EndsWith(" ") Then
                     If StaPoints(iState).Length <= K Then   '配列サイズチェック
                         ReDim Preserve StaPoints(iState)(StaPoints(iState).Length + iStateTblSize)
                     End If
@@ -565,15 +565,15 @@ Partial Public Class Form1
         For i = 0 To 4
             For K = 0 To StaPointCnt(i) - 1
                 Select Case i
-                    Case enmStatus.Hold
+                    Case enmDataSta.StaRun
                         br = Brushes.Blue
-                    Case enmStatus.Edit
+                    Case enmDataSta.StaEco
                         br = Brushes.Green
-                    Case enmStatus.Alarm
+                    Case enmDataSta.StaWarning
                         br = Brushes.Pink
-                    Case enmStatus.ManualHeat
+                    Case enmDataSta.StaAlarm
                         br = Brushes.Red
-                    Case enmStatus.ManualCool
+                    Case enmDataSta.StaStop
                         br = Brushes.Yellow
                     Case Else
                         br = Brushes.Blue

@@ -629,6 +629,138 @@ Partial Public Class Form1
             MessageBox.Show(ex.Message, "ERROR")
         End Try
     End Function
+
+    ''' <summary>
+    ''' レコード読込み：pos のレコードを tbl に1行追加し、pos を次のレコードへ進める
+    ''' </summary>
+    Private Sub readRecord(ByRef buf() As Byte, ByRef pos As Long, ByRef tempMax As Double, ByRef tempMin As Double, _
+                           ByVal presMin As Double, ByVal presMax As Double, ByVal tbl As DataTable)
+        Dim dRow As DataRow = tbl.NewRow
+        Dim recTime As Date = DateSerial(2007, 1, 1).AddSeconds(System.BitConverter.ToInt32(buf, pos))
+        Dim state As Integer = System.BitConverter.ToInt32(buf, pos + 4)
+        Dim strTime As String = recTime.ToString(g_cInitData.DateFormatString & " HH:mm:ss")
+
+        dRow(3) = recTime
+        '状態（Form4 のCSV出力と同じ判定）
+        If ((state >> 31) And &H1) = 0 Then
+            dRow(4) = rm.getString("STAT_STOP")
+        ElseIf ((state >> 29) And &H1) = 1 AndAlso ((state >> 28) And &H1) = 1 Then
+            dRow(4) = rm.getString("STAT_ALARM")
+        ElseIf ((state >> 29) And &H1) = 1 Then
+            dRow(4) = rm.getString("STAT_WARN")
+        ElseIf ((state >> 27) And &H1) = 1 Then
+            dRow(4) = rm.getString("STAT_ECO")
+        Else
+            dRow(4) = rm.getString("STAT_RUN")
+        End If
+
+        For i As Integer = 1 To CInt(g_itemNo)
+            If g_bteKind(i) <> 0 Then
+                If ((state >> (i - 1)) And &H1) = 0 Then
+                    dRow(g_bteKind(i)) = "---"
+                Else
+                    Dim iShift As Integer = Math.Max(g_h_mag(i), 1)
+                    Dim dValue As Double = System.BitConverter.ToInt16(buf, pos + 6 + 2 * i) / 10 ^ (iShift - 1)
+                    dRow(g_bteKind(i)) = dValue.ToString("F" & (iShift - 1))
+                    Select Case g_bteKind(i)
+                        Case 7, 8, 23 To 26, 27, 28
+                        Case Else
+                            tempMax = Math.Max(tempMax, dValue)
+                            tempMin = Math.Min(tempMin, dValue)
+                    End Select
+                End If
+            End If
+        Next
+
+        'メモ
+        For Each strMemo As String In g_arListMemo
+            If strMemo.StartsWith(strTime) Then
+                dRow(30) = Mid(strMemo, 21)
+                Exit For
+            End If
+        Next
+        dRow(31) = g_strFullName
+
+        g_bColFlg(3) = True
+        g_bColFlg(4) = True
+        g_bColFlg(30) = True
+        tbl.Rows.Add(dRow)
+        dRow.AcceptChanges()
+        pos += 8 + 2 * g_itemNo
+    End Sub
+
+    ''' <summary>
+    ''' Only the first of units 3, 4 or 20 takes effect, and unknown codes are ignored.
+    ''' </summary>
+    Public Sub PresUnitSelect(ByVal PresUnit As Integer)
+        If Not blnPrsUnitFlg Then
+            If PresUnit = 3 Then             '圧力単位(MPa)
+                PaType = "MPa"
+                blnPrsUnitFlg = True
+            ElseIf PresUnit = 4 Then       '圧力単位(hPa)
+                PaType = "hPa"
+                blnPrsUnitFlg = True
+            ElseIf PresUnit = 20 Then        '圧力単位(kPa)
+                PaType = "kPa"
+                blnPrsUnitFlg = True
+            End If
+        End If
+    End Sub
+
+    '圧力単位の表示設定（範囲ラベル、グラフの単位、列名）
+    Public Sub PresUnitViewSetting()
+        If PaType = "hPa" Then
+            Label29.Text = rm.getString("ERA_PRESh")
+            strPrsTxt_BARE = "G_hPa"
+            strPrsTxt_FRAME = "G_hPa2"
+            g_cResxMng.UnitChghPa()
+        ElseIf PaType = "kPa" Then
+            Label29.Text = rm.getString("ERA_PRESk")
+            strPrsTxt_BARE = "G_kPa"
+            strPrsTxt_FRAME = "G_kPa2"
+            g_cResxMng.UnitChgkPa()
+        Else
+            Label29.Text = rm.getString("ERA_PRES")
+            strPrsTxt_BARE = "G_MPa"
+            strPrsTxt_FRAME = "G_MPa2"
+            g_cResxMng.INIT()
+        End If
+    End Sub
+
+    '圧力軸の範囲設定（呼出元により最小・最大の順が異なる）
+    Public Sub PresMaxMinSetting(ByVal dValue1 As Double, ByVal dValue2 As Double)
+        Dim dLimMin As Double, dLimMax As Double
+        Dim iDecimal As Integer
+        If PaType = "hPa" Then
+            dLimMin = gc_iPreshPaMin
+            dLimMax = gc_iPreshPaMax
+            dPrsMinRng = gc_iPreshPaMaxMinDiffLimit
+            iDecimal = 0
+        ElseIf PaType = "kPa" Then
+            dLimMin = gc_iPreskPaMin
+            dLimMax = gc_iPreskPaMax
+            dPrsMinRng = gc_iPreskPaMaxMinDiffLimit
+            iDecimal = 1
+        Else
+            dLimMin = gc_dPresMPaMin
+            dLimMax = gc_dPresMPaMax
+            dPrsMinRng = gc_dPresMPaMaxMinDiffLimit
+            iDecimal = 2
+        End If
+        nup_Graph_Pres_Min.DecimalPlaces = iDecimal
+        nup_Graph_Pres_Max.DecimalPlaces = iDecimal
+        nup_Graph_Pres_Min.Increment = CDec(10 ^ -iDecimal)
+        nup_Graph_Pres_Max.Increment = CDec(10 ^ -iDecimal)
+        ' The minimum box stops the minimum span below the top and the maximum box above the bottom.
+        nup_Graph_Pres_Min.Minimum = CDec(dLimMin)
+        nup_Graph_Pres_Min.Maximum = CDec(dLimMax - dPrsMinRng)
+        nup_Graph_Pres_Max.Minimum = CDec(dLimMin + dPrsMinRng)
+        nup_Graph_Pres_Max.Maximum = CDec(dLimMax)
+        nup_Graph_Pres_Min.Value = CDec(Math.Min(Math.Max(Math.Min(dValue1, dValue2), dLimMin), dLimMax - dPrsMinRng))
+        nup_Graph_Pres_Max.Value = CDec(Math.Max(Math.Min(Math.Max(dValue1, dValue2), dLimMax), dLimMin + dPrsMinRng))
+        g_dGraPresMin = Convert.ToDouble(nup_Graph_Pres_Min.Value)
+        g_dGraPresMax = Convert.ToDouble(nup_Graph_Pres_Max.Value)
+    End Sub
 #End Region
 
 End Class

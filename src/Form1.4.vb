@@ -196,23 +196,7 @@ Partial Public Class Form1
                 End If
                 ' Column 3 is searched, the same time column the graph reads its start from.
                 SearchGridRowList(tmpDatime.ToString(g_cInitData.DateFormatString & " HH:mm:ss"), 3, 0, 0)
-                LanguageLToolStripMenuItem.Enabled = True
-                TSM_Init.Enabled = False
-                TSM_Disp.Enabled = False
-                GrB_Graph.Visible = False
-                GrB_List.Visible = True
-                ' The list view uses the narrow 800 layout; the graph view widens it to 1020 only
-                ' when the RC panel is shown.
-                Me.Width = 800
-                GrB_Graph.Width = 786
-                TSM_FILE_Open.Enabled = True
-                TSM_FILE_Memo_Save.Enabled = True
-                TSM_FILE_CSV.Enabled = True
-                cmd_Graph.Enabled = True
-                cmd_List.Enabled = False
-                cmd_Print.Enabled = False
-                cmd_Graph.Image = bmpGraph
-                cmd_List.Image = bmpListSelect
+                InitListDisp()
                 If g_bGraNowExp Then
                     With g_ExpData(0)
                         g_dGraTempMin = .dblTempMin
@@ -269,8 +253,8 @@ Partial Public Class Form1
 
                 GrB_Graph.Visible = True
                 GrB_List.Visible = False
-                ' The RC panel and the wider form appear only when g_RCType is not RC_FILT.
-                If g_RCType <> RcKind.RC_FILT Then
+                ' The RC panel and the wider form appear only when an R/C pattern is selected.
+                If g_RCType <> enmPtnNo.None Then
                     Me.Width = 1020
                     GrB_Graph.Width = 1006
                     GrB_RC.Visible = True
@@ -307,5 +291,48 @@ Partial Public Class Form1
             colValue = leftMargin + rightMargin
         End If
         widthValue = pic_Graph.Width - colValue
+    End Sub
+
+    'リスト表示の初期化
+    Private Sub InitListDisp()
+        LanguageLToolStripMenuItem.Enabled = True
+        TSM_Init.Enabled = False
+        TSM_Disp.Enabled = False
+        GrB_Graph.Visible = False
+        GrB_List.Visible = True
+        ' The list view uses the narrow 800 layout; the graph view widens it to 1020 only
+        ' when the RC panel is shown.
+        Me.Width = 800
+        GrB_Graph.Width = 786
+        TSM_FILE_Open.Enabled = True
+        TSM_FILE_Memo_Save.Enabled = True
+        TSM_FILE_CSV.Enabled = True
+        cmd_Graph.Enabled = True
+        cmd_List.Enabled = False
+        cmd_Print.Enabled = False
+        cmd_Graph.Image = bmpGraph
+        cmd_List.Image = bmpListSelect
+    End Sub
+
+    'グラフ表示の初期化（ズーム解除、次のGraphMoveでデータを読み直す）
+    Private Sub InitGraphDisp(ByVal startDate As Date)
+        g_dGraFrom = startDate
+        g_ExpCnt = 0
+        CHK_Exp.Checked = False
+        cmd_Undo.Enabled = False
+        g_bGraNowExp = False
+        g_pGraNow.X = 50
+        g_pGraNow.Y = 0
+        g_dGraHour_old = 0
+    End Sub
+
+    'リストの列名と表示列の設定
+    Private Sub SetListName()
+        For i As Integer = 5 To 28
+            DataGridView1.Columns(i).HeaderText = g_cListName.GetListNameCOL(i)
+        Next
+        For i As Integer = 0 To DataGridView1.Columns.Count - 1
+            DataGridView1.Columns(i).Visible = g_bColFlg(i)
+        Next
     End Sub
 End Class

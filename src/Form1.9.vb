@@ -169,7 +169,7 @@ Partial Public Class Form1
         If (MessageBox.Show(rm.getString("T_LANGUAGE_CHG"), rm.getString("TAITL"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel) Then
             Exit Sub
         End If
-        SetLanguageInf(INIReader.LANFLAG.JAPANESE)
+        SetLanguageInf(LANG_JPN)
         JapaneseJToolStripMenuItem.Enabled = False
         EnglishEToolStripMenuItem.Enabled = True
 
@@ -179,7 +179,7 @@ Partial Public Class Form1
         If (MessageBox.Show(rm.getString("T_LANGUAGE_CHG"), rm.getString("TAITL"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel) Then
             Exit Sub
         End If
-        SetLanguageInf(INIReader.LANFLAG.ENGLISH)
+        SetLanguageInf(LANG_ENG)
         JapaneseJToolStripMenuItem.Enabled = True
         EnglishEToolStripMenuItem.Enabled = False
     End Sub
@@ -454,7 +454,7 @@ Partial Public Class Form1
         If bStartChk Then
             ' No confirmation is asked for ES_NEW recorders or for any view other than
             ' ComtrecView. Only the remaining case can cancel the jump.
-            If g_RCType = eRecoderType.ES_NEW OrElse g_RCDispKind <> eRecoderView.ComtrecView Then
+            If g_RCType = enmPtnNo.None OrElse g_RCDispKind <> enmRCDispKind.Edit Then
 
             Else
                 ' スクロールボタンを押すと、条件表示が消えます。よろしいですか？

@@ -327,7 +327,7 @@ Public Class InitData
         End Set
     End Property
 
-    Default Public Property Line(ByVal Index As Integer) As String
+    Default Public Property DataList(ByVal Index As Integer) As String
         Get
             Return p_strLine(Index)
         End Get

@@ -106,7 +106,7 @@ Public Class clsResxMng
     ''' <summary>
     ''' Default property: obj(5) reads the graph name stored in slot 5.
     ''' </summary>
-    Default Public ReadOnly Property strGetGL(ByVal index As Integer) As String
+    Default Public ReadOnly Property Item(ByVal index As Integer) As String
         Get
             Return p_ResxNames(index).GL
         End Get
