@@ -18,27 +18,7 @@ Partial Public Class Form1
                 .Title = strTitle
                 .Filter = strFilter
                 If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-                    'ファイル名を取得
-                    g_strFullName = OpenFileDialog1.FileName
-                    Dim dirName As String = Path.GetFileName(OpenFileDialog1.FileName)
-                    If (g_cInitData.SaveDir <> Path.GetDirectoryName(g_strFullName)) Then
-                        g_cInitData.SaveDir = Path.GetDirectoryName(g_strFullName)
-                    End If
-                    ' CameraDir always follows the folder of the last opened file.
-                    g_cInitData.CameraDir = g_cInitData.SaveDir
-
-                    'テキストを初期化
-                    Me.txt_Type.Text() = ""
-                    Me.txt_ChbName.Text() = ""
-                    Me.txt_Sampling.Text() = ""
-                    Me.txt_LogCnt.Text() = ""
-                    Me.txt_StartTime.Text() = ""
-                    Me.txt_EndTime.Text() = ""
-                    Me.txt_FileMemo.Text() = ""
-                    ' Cleared so the emptied memo does not count as an edit to save.
-                    Me.txt_FileMemo.Modified = False
-
-                    SelectData2()
+                    OpenLogFile(OpenFileDialog1.FileName)
 
                 End If
             End With
@@ -47,6 +27,31 @@ Partial Public Class Form1
             MessageBox.Show(ex.Message, "ERROR")
         End Try
 
+    End Sub
+
+    'ログファイルを開く（ファイルを開く、ドロップ）
+    Private Sub OpenLogFile(ByVal strFileName As String)
+        'ファイル名を取得
+        g_strFullName = strFileName
+        Dim dirName As String = Path.GetFileName(strFileName)
+        If (g_cInitData.SaveDir <> Path.GetDirectoryName(g_strFullName)) Then
+            g_cInitData.SaveDir = Path.GetDirectoryName(g_strFullName)
+        End If
+        ' CameraDir always follows the folder of the last opened file.
+        g_cInitData.CameraDir = g_cInitData.SaveDir
+
+        'テキストを初期化
+        Me.txt_Type.Text() = ""
+        Me.txt_ChbName.Text() = ""
+        Me.txt_Sampling.Text() = ""
+        Me.txt_LogCnt.Text() = ""
+        Me.txt_StartTime.Text() = ""
+        Me.txt_EndTime.Text() = ""
+        Me.txt_FileMemo.Text() = ""
+        ' Cleared so the emptied memo does not count as an edit to save.
+        Me.txt_FileMemo.Modified = False
+
+        SelectData2()
     End Sub
 
     Private Function SelectData2() As Boolean
@@ -182,7 +187,7 @@ Partial Public Class Form1
     End Function
 
     'グラフ/リスト表示
-    Private Sub DISP_Graph(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DISP_Graph(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Graph.Click, cmd_List.Click
         Dim tmpDatime As DateTime
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Try

@@ -111,7 +111,7 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub unp_Leave(sender As Object, e As EventArgs)
+    Private Sub unp_Leave(sender As Object, e As EventArgs) Handles nup_Graph_Temp_Min.Leave, nup_Graph_Temp_Max.Leave, nup_Graph_Humi_Min.Leave, nup_Graph_Humi_Max.Leave, nup_Graph_Pres_Min.Leave, nup_Graph_Pres_Max.Leave
 
         Try
 

@@ -305,7 +305,7 @@ cEND:
     End Sub
 
     '移動ボタン
-    Private Sub cmd_Move_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmd_Move_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmd_LeftP.Click, cmd_Left.Click, cmd_Right.Click, cmd_RightP.Click
         Try
             ' In edit display mode, except for type 6, moving the view discards the edit. The user
             ' must confirm, and Cancel is the default button.

@@ -193,6 +193,12 @@ Partial Public Class Form1
         ' This runs after SetLanguage so the column names come from the newly chosen language.
         Call gDataTableSetString()
         Call Me.Init_SetString()
+        Call ClearFileDisp()
+        gc_HtrFile.DictInit()
+    End Sub
+
+    'ファイル未選択の状態にする
+    Private Sub ClearFileDisp()
         'フォームの情報を初期状態にする
         txt_Type.Text = ""
         txt_ChbName.Text = ""
@@ -232,7 +238,6 @@ Partial Public Class Form1
         txt_FileMemo.ReadOnly = True
         txt_FileMemo.BackColor = System.Drawing.SystemColors.Control
         TSM_FILE_Memo_Save.Enabled = False
-        gc_HtrFile.DictInit()
     End Sub
 #End Region
 

@@ -32,7 +32,57 @@ Partial Public Class Form1
 #End Region
 
 #Region "Function"
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        g_cInitData = New InitData
+        g_cInitData.BootedInit()
+        g_cInitData.SetLanguage()
+        gDataTableSetString()
+        Init_SetString()
+        gc_HtrFile.DictInit()
 
+        ' RCデータ表示文字列TextBox
+        For i As Integer = 0 To 4
+            ColRCStartDate(i) = CType(GetControl(Me, "txt_RCStartDate" & (i + 1).ToString), TextBox)
+            ColRCEndDate(i) = CType(GetControl(Me, "txt_RCEndDate" & (i + 1).ToString), TextBox)
+            ColRCStartTemp(i) = CType(GetControl(Me, "txt_RCStartTemp" & (i + 1).ToString), TextBox)
+            ColRCEndTemp(i) = CType(GetControl(Me, "txt_RCEndTemp" & (i + 1).ToString), TextBox)
+            ColRCdeltaDate(i) = CType(GetControl(Me, "txt_RCdeltaDate" & (i + 1).ToString), TextBox)
+            ColRCdeltaTemp(i) = CType(GetControl(Me, "txt_RCdeltaTemp" & (i + 1).ToString), TextBox)
+            ColRC(i) = CType(GetControl(Me, "txt_RC" & (i + 1).ToString), TextBox)
+        Next
+        ClearRCDataDisp()
+
+        InitListDisp()
+        ClearFileDisp()
+        JapaneseJToolStripMenuItem.Enabled = (g_cInitData.Lang = LANG_ENG)
+        EnglishEToolStripMenuItem.Enabled = (g_cInitData.Lang <> LANG_ENG)
+        g_windowState = Me.WindowState
+        ' The splash fades in while the main form loads.
+        TryCast(My.Application.SplashScreen, LogoForm)?.SetVisible(True)
+    End Sub
+
+    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        g_cInitData.ActivateForm(Me)
+    End Sub
+
+    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            e.Effect = DragDropEffects.Copy
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+
+    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+        Dim files() As String = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
+        MemoUpdateCheck()
+        OpenLogFile(files(0))
+    End Sub
+
+    Private Sub TSM_FILE_End_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSM_FILE_End.Click
+        MemoUpdateCheck()
+        Me.Close()
+    End Sub
 #End Region
 
     Private components As System.ComponentModel.IContainer
