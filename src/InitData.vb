@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Holds viewer settings. The constructor reads the INI file under StartupPath\INIT, named after
@@ -55,13 +56,15 @@ Public Class InitData
     End Structure
 
     Private Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias _
-        "GetPrivateProfileString" (ByVal lpAppName As String, _
-        ByVal lpKeyName As String, ByVal lpDefault As String, _
+        "GetPrivateProfileString" (<MarshalAs(UnmanagedType.LPTStr)> ByVal lpAppName As String, _
+        <MarshalAs(UnmanagedType.LPTStr)> ByVal lpKeyName As String, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpDefault As String, _
         ByVal lpReturnedString As StringBuilder, _
-        ByVal nSize As Integer, ByVal lpFileName As String) _
+        ByVal nSize As Integer, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpFileName As String) _
         As Integer
 
-    Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    ' The strings are passed as plain in-parameters (MarshalAs): Mono copies a Declare's String
+    ' arguments back into the caller, cutting non-ASCII text and failing on Nothing.
+    Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" (<MarshalAs(UnmanagedType.LPStr)> ByVal lpAppName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpKeyName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpString As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
 
     Private IniFileName As String
     Private ProductCodeInfoFileName As String
