@@ -74,7 +74,7 @@ Partial Public Class Form1
                 g_bColFlg(ii) = False
             Next
 
-            DataGridView1.DataSource = ""
+            DataGridView1.DataSource = Nothing
             ' Both dates start as 2007/01/01 and are read back after Data_load, so if Data_load
             ' leaves them unchanged the pickers and graph span fall back to that date.
             Dim st_date As String = DateAdd(DateInterval.Second, 0, DateSerial(2007, 1, 1))

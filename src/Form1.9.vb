@@ -15,9 +15,9 @@ Partial Public Class Form1
         Try
             Dim bUpdated As Boolean
             bUpdated = False
-            ' DataSource is set to "" when no data is loaded (see SetLanguageInf). In that case
+            ' DataSource is set to Nothing when no data is loaded (see SetLanguageInf). In that case
             ' nothing is checked and the result is True.
-            If DataGridView1.DataSource.ToString = "" Then Exit Try
+            If DataGridView1.DataSource Is Nothing Then Exit Try
             If txt_FileMemo.Modified Then
                 bUpdated = True
             Else
@@ -217,7 +217,7 @@ Partial Public Class Form1
         For i As Integer = 5 To 28
             g_bColFlg(i) = False
         Next
-        Me.DataGridView1.DataSource = ""
+        Me.DataGridView1.DataSource = Nothing
 
         'カレントデータも初期化
         Dim sDateFrom As String = DateAdd(DateInterval.Second, 00, DateSerial(2007, 1, 1))

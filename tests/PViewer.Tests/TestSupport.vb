@@ -1,0 +1,101 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Helpers for the tests: small .clg logs as formats.md describes them, calls of Form1's private
+''' handlers, and answers to the dialogs the program opens.
+''' </summary>
+Friend Module TestSupport
+
+    Friend ReadOnly TestDir As String = Path.Combine(Path.GetTempPath(), "pviewer-tests")
+
+    ''' <summary>
+    ''' A .clg log with an external temperature (column 6) and a humidity (column 8) item. Record k
+    ''' is at t0 + k * interval with the state stateOf(k) and the raw values 235 + k and 500.
+    ''' </summary>
+    Friend Function MakeClg(ByVal name As String, ByVal count As Integer, Optional ByVal interval As Integer = 60, _
+                            Optional ByVal stateOf As Func(Of Integer, Integer) = Nothing, _
+                            Optional ByVal t0 As Integer = 536457600) As String
+        Directory.CreateDirectory(TestDir)
+        Dim file As String = Path.Combine(TestDir, name)
+        Dim buf(512 + count * 12 - 1) As Byte
+        Dim put = Sub(pos As Integer, value As Integer) BitConverter.GetBytes(value).CopyTo(buf, pos)
+        put(0, buf.Length) : put(4, 512)
+        Text.Encoding.ASCII.GetBytes("SAMPLE-MODEL").CopyTo(buf, 16)
+        put(32, &H5000000) : put(36, 12) : put(40, 345)
+        BitConverter.GetBytes(CShort(interval)).CopyTo(buf, 128)
+        BitConverter.GetBytes(CShort(2)).CopyTo(buf, 130)
+        put(132, count) : put(136, t0) : put(140, t0 + (count - 1) * interval)
+        New Byte() {1, 2, 0, 0, 0, 2, 14, 0, 2, 2, 0, 0, 0, 2, 4, 0}.CopyTo(buf, 160)
+        For k As Integer = 0 To count - 1
+            Dim pos As Integer = 512 + k * 12
+            put(pos, t0 + k * interval)
+            put(pos + 4, If(stateOf Is Nothing, &H80000003, stateOf(k)))
+            BitConverter.GetBytes(CShort(235 + k)).CopyTo(buf, pos + 8)
+            BitConverter.GetBytes(CShort(500)).CopyTo(buf, pos + 10)
+        Next
+        IO.File.WriteAllBytes(file, buf)
+        IO.File.Delete(file.ToLower.Replace(".clg", "m.clg"))
+        Return file
+    End Function
+
+    ''' <summary>Calls a member of the program that only its own handlers reach.</summary>
+    Friend Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf target Is Type, DirectCast(target, Type), target.GetType)
+        Return t.InvokeMember(name, BindingFlags.InvokeMethod Or BindingFlags.NonPublic Or BindingFlags.Public Or _
+                              BindingFlags.Instance Or BindingFlags.Static, Nothing, If(TypeOf target Is Type, Nothing, target), args)
+    End Function
+
+    Friend Function GetField(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    ''' <summary>
+    ''' Runs action while answer handles each form that opens on top of it (a dialog or a message
+    ''' box), from a timer on the same thread, as a user would answer it.
+    ''' </summary>
+    Friend Sub WithDialogs(ByVal answer As Action(Of Form), ByVal action As Action)
+        Dim seen As New List(Of Form)
+        For Each f As Form In Application.OpenForms
+            seen.Add(f)
+        Next
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If Not seen.Contains(f) AndAlso f.Visible Then
+                                         seen.Add(f)
+                                         answer(f)
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        Try
+            action()
+        Finally
+            tmr.Stop()
+            tmr.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The text of every control on a form, for checking what a dialog says.</summary>
+    Friend Function AllText(ByVal parent As Control) As String
+        Dim s As String = parent.Text
+        For Each c As Control In parent.Controls
+            s &= vbLf & AllText(c)
+        Next
+        Return s
+    End Function
+
+    ''' <summary>A Form1 that has run its own Load, as at a start.</summary>
+    Friend Function LoadedForm1() As Form1
+        Dim frm As Form1 = P_Viewer.My.MyProject.Forms.Form1
+        If Not frm.Visible Then
+            frm.Show()
+            Application.DoEvents()
+        End If
+        Return frm
+    End Function
+
+End Module
