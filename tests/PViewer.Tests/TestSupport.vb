@@ -27,7 +27,8 @@ Friend Module TestSupport
         BitConverter.GetBytes(CShort(interval)).CopyTo(buf, 128)
         BitConverter.GetBytes(CShort(2)).CopyTo(buf, 130)
         put(132, count) : put(136, t0) : put(140, t0 + (count - 1) * interval)
-        New Byte() {1, 2, 0, 0, 0, 2, 14, 0, 2, 2, 0, 0, 0, 2, 4, 0}.CopyTo(buf, 160)
+        Dim descriptors() As Byte = {1, 2, 0, 0, 0, 2, 14, 0, 2, 2, 0, 0, 0, 2, 4, 0}
+        descriptors.CopyTo(buf, 160)
         For k As Integer = 0 To count - 1
             Dim pos As Integer = 512 + k * 12
             put(pos, t0 + k * interval)
@@ -88,10 +89,26 @@ Friend Module TestSupport
         Return s
     End Function
 
+    ''' <summary>
+    ''' Under the test host the program's folder (Application.StartupPath) is the host's: the shipped
+    ''' INIT files are put there, with the language given, as a user's first start finds them.
+    ''' </summary>
+    Friend Function ResetIni(Optional ByVal lang As Integer = 0) As String
+        Dim dir As String = Path.Combine(Application.StartupPath, "INIT")
+        Directory.CreateDirectory(dir)
+        For Each f As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INIT"))
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)), True)
+        Next
+        Dim ini As String = Path.Combine(dir, "P-Viewer.INI")
+        File.WriteAllText(ini, File.ReadAllText(ini).Replace("Language=0", "Language=" & lang))
+        Return ini
+    End Function
+
     ''' <summary>A Form1 that has run its own Load, as at a start.</summary>
     Friend Function LoadedForm1() As Form1
         Dim frm As Form1 = P_Viewer.My.MyProject.Forms.Form1
         If Not frm.Visible Then
+            ResetIni()
             frm.Show()
             Application.DoEvents()
         End If
