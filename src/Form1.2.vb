@@ -709,7 +709,12 @@ Partial Public Class Form1
 
     '圧力単位の表示設定（範囲ラベル、グラフの単位、列名）
     Public Sub PresUnitViewSetting()
-        If PaType = "hPa" Then
+        If PaType = "MPa" Then
+            Label29.Text = rm.getString("ERA_PRES")
+            strPrsTxt_BARE = "G_MPa"
+            strPrsTxt_FRAME = "G_MPa2"
+            g_cResxMng.INIT()
+        ElseIf PaType = "hPa" Then
             Label29.Text = rm.getString("ERA_PRESh")
             strPrsTxt_BARE = "G_hPa"
             strPrsTxt_FRAME = "G_hPa2"
@@ -719,11 +724,6 @@ Partial Public Class Form1
             strPrsTxt_BARE = "G_kPa"
             strPrsTxt_FRAME = "G_kPa2"
             g_cResxMng.UnitChgkPa()
-        Else
-            Label29.Text = rm.getString("ERA_PRES")
-            strPrsTxt_BARE = "G_MPa"
-            strPrsTxt_FRAME = "G_MPa2"
-            g_cResxMng.INIT()
         End If
     End Sub
 
@@ -731,21 +731,22 @@ Partial Public Class Form1
     Public Sub PresMaxMinSetting(ByVal dValue1 As Double, ByVal dValue2 As Double)
         Dim dLimMin As Double, dLimMax As Double
         Dim iDecimal As Integer
-        If PaType = "hPa" Then
-            dLimMin = gc_iPreshPaMin
-            dLimMax = gc_iPreshPaMax
-            dPrsMinRng = gc_iPreshPaMaxMinDiffLimit
-            iDecimal = 0
-        ElseIf PaType = "kPa" Then
-            dLimMin = gc_iPreskPaMin
-            dLimMax = gc_iPreskPaMax
-            dPrsMinRng = gc_iPreskPaMaxMinDiffLimit
-            iDecimal = 1
-        Else
+        ' As in Data_load, any unit other than MPa or hPa takes the kPa range.
+        If PaType = "MPa" Then
             dLimMin = gc_dPresMPaMin
             dLimMax = gc_dPresMPaMax
             dPrsMinRng = gc_dPresMPaMaxMinDiffLimit
             iDecimal = 2
+        ElseIf PaType = "hPa" Then
+            dLimMin = gc_iPreshPaMin
+            dLimMax = gc_iPreshPaMax
+            dPrsMinRng = gc_iPreshPaMaxMinDiffLimit
+            iDecimal = 0
+        Else
+            dLimMin = gc_iPreskPaMin
+            dLimMax = gc_iPreskPaMax
+            dPrsMinRng = gc_iPreskPaMaxMinDiffLimit
+            iDecimal = 1
         End If
         nup_Graph_Pres_Min.DecimalPlaces = iDecimal
         nup_Graph_Pres_Max.DecimalPlaces = iDecimal
