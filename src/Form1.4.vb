@@ -208,8 +208,8 @@ Partial Public Class Form1
                         g_dGraTempMax = .dblTempMax
                         g_dGraHumiMin = .dblHumiMin
                         g_dGraHumiMax = .dblHumiMax
-                        g_dGraPresMax = .dblPresMin
-                        g_dGraPresMin = .dblPresMax
+                        g_dGraPresMax = .dblPresMax
+                        g_dGraPresMin = .dblPresMin
                         g_dGraHour = .dblHour
                         g_dGraFrom = .datFromDate
                         g_pGraNow.X = .intNowX
@@ -329,6 +329,8 @@ Partial Public Class Form1
         g_pGraNow.X = 50
         g_pGraNow.Y = 0
         g_dGraHour_old = 0
+        g_dGraHumiMin = Convert.ToDouble(nup_Graph_Humi_Min.Value)
+        g_dGraHumiMax = Convert.ToDouble(nup_Graph_Humi_Max.Value)
     End Sub
 
     'リストの列名と表示列の設定

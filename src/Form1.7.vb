@@ -273,8 +273,8 @@ cEND:
                 g_dGraHumiMin = .dblHumiMin
                 g_dGraHumiMax = .dblHumiMax
 
-                g_dGraPresMax = .dblPresMin
-                g_dGraPresMin = .dblPresMax
+                g_dGraPresMax = .dblPresMax
+                g_dGraPresMin = .dblPresMin
                 g_dGraHour = .dblHour
                 g_dGraFrom = .datFromDate
                 g_pGraNow.X = .intNowX
