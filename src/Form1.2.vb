@@ -152,24 +152,24 @@ Partial Public Class Form1
                 'データの最大、最小が同じ場合
                 '表現範囲を最大、最小見合わせズラす(設定数値は-99～999の範囲で設定協議事項)
                 If Math.Floor(AtsuLim2) - 10 < -99 Then
-                    nup_Graph_Temp_Min.Text = -99
+                    nup_Graph_Temp_Min.Value = -99
                 Else
-                    nup_Graph_Temp_Min.Text = Math.Floor(AtsuLim2) - 10
+                    nup_Graph_Temp_Min.Value = Math.Floor(AtsuLim2) - 10
                 End If
                 If Math.Ceiling(AtsuLim1) + 10 > 999 Then
-                    nup_Graph_Temp_Max.Text = 999
+                    nup_Graph_Temp_Max.Value = 999
                 Else
-                    nup_Graph_Temp_Max.Text = Math.Ceiling(AtsuLim1) + 10
+                    nup_Graph_Temp_Max.Value = Math.Ceiling(AtsuLim1) + 10
                 End If
             Else
                 'データと項目の最大、最小が異なる場合
                 ' あらかじめ 0～100 に設定 
-                nup_Graph_Temp_Min.Text = 0
-                nup_Graph_Temp_Max.Text = 100
+                nup_Graph_Temp_Min.Value = 0
+                nup_Graph_Temp_Max.Value = 100
             End If
 
-            ' Value is read back after Text is set, so NumericUpDown parses the text and holds it
-            ' to its own Minimum/Maximum first.
+            ' Value is set rather than Text: on Mono, a Text set read back through Value leaves the
+            ' box ignoring the next value typed into it. The values above lie within each box's range.
             g_dGraTempMin = Convert.ToDouble(nup_Graph_Temp_Min.Value)
             g_dGraTempMax = Convert.ToDouble(nup_Graph_Temp_Max.Value)
 

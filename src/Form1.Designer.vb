@@ -1696,7 +1696,6 @@ Partial Class Form1
         Me.nup_Graph_Pres_Max.Name = "nup_Graph_Pres_Max"
         Me.nup_Graph_Pres_Max.Size = New System.Drawing.Size(55, 19)
         Me.nup_Graph_Pres_Max.TabIndex = 11
-        Me.nup_Graph_Pres_Max.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nup_Graph_Pres_Max.Value = New Decimal(New Integer() {2026, 0, 0, 0})
         Me.nup_Graph_Pres_Max.Visible = False
         '
@@ -1708,7 +1707,6 @@ Partial Class Form1
         Me.nup_Graph_Humi_Max.Name = "nup_Graph_Humi_Max"
         Me.nup_Graph_Humi_Max.Size = New System.Drawing.Size(55, 19)
         Me.nup_Graph_Humi_Max.TabIndex = 7
-        Me.nup_Graph_Humi_Max.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nup_Graph_Humi_Max.Value = New Decimal(New Integer() {100, 0, 0, 0})
         Me.nup_Graph_Humi_Max.Visible = False
         '
@@ -1720,7 +1718,6 @@ Partial Class Form1
         Me.nup_Graph_Pres_Min.Name = "nup_Graph_Pres_Min"
         Me.nup_Graph_Pres_Min.Size = New System.Drawing.Size(55, 19)
         Me.nup_Graph_Pres_Min.TabIndex = 9
-        Me.nup_Graph_Pres_Min.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nup_Graph_Pres_Min.Value = New Decimal(New Integer() {99, 0, 0, -2147483648})
         Me.nup_Graph_Pres_Min.Visible = False
         '
@@ -1731,7 +1728,6 @@ Partial Class Form1
         Me.nup_Graph_Humi_Min.Name = "nup_Graph_Humi_Min"
         Me.nup_Graph_Humi_Min.Size = New System.Drawing.Size(55, 19)
         Me.nup_Graph_Humi_Min.TabIndex = 5
-        Me.nup_Graph_Humi_Min.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nup_Graph_Humi_Min.Value = New Decimal(New Integer() {90, 0, 0, 0})
         Me.nup_Graph_Humi_Min.Visible = False
         '
@@ -1753,7 +1749,6 @@ Partial Class Form1
         Me.nup_Graph_Temp_Max.Name = "nup_Graph_Temp_Max"
         Me.nup_Graph_Temp_Max.Size = New System.Drawing.Size(55, 19)
         Me.nup_Graph_Temp_Max.TabIndex = 3
-        Me.nup_Graph_Temp_Max.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nup_Graph_Temp_Max.Value = New Decimal(New Integer() {999, 0, 0, 0})
         '
         'Label28
@@ -1802,7 +1797,6 @@ Partial Class Form1
         Me.nup_Graph_Temp_Min.Name = "nup_Graph_Temp_Min"
         Me.nup_Graph_Temp_Min.Size = New System.Drawing.Size(55, 19)
         Me.nup_Graph_Temp_Min.TabIndex = 1
-        Me.nup_Graph_Temp_Min.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nup_Graph_Temp_Min.Value = New Decimal(New Integer() {989, 0, 0, 0})
         '
         'Label27
@@ -1959,7 +1953,7 @@ Partial Class Form1
         '
         Me.lab_DateTime.Location = New System.Drawing.Point(120, 23)
         Me.lab_DateTime.Name = "lab_DateTime"
-        Me.lab_DateTime.Size = New System.Drawing.Size(145, 12)
+        Me.lab_DateTime.Size = New System.Drawing.Size(145, 14)
         Me.lab_DateTime.TabIndex = 1
         Me.lab_DateTime.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
