@@ -713,7 +713,7 @@ Public Class frmMergeLog
 
       Buffer.BlockCopy(buf_fileHead, 0, buf_fileOut, 0, buf_fileHead.Length - 1)
       ' buf_out goes in at offset 511, so its index 1, the first record byte, lands at offset 512.
-      Buffer.BlockCopy(buf_out, 0, buf_fileOut, buf_fileHead.Length - 1, buf_out.Length - 1)
+      Buffer.BlockCopy(buf_out, 0, buf_fileOut, buf_fileHead.Length - 1, buf_out.Length)
 
       'ファイルの書き込み
       Dim aout As New IO.FileStream(filePath, IO.FileMode.Create, IO.FileAccess.Write)
@@ -764,11 +764,11 @@ Public Class frmMergeLog
 
         'ファイル前半の範囲編集が指定された場合
         '２分探索で開始時間前までのデータの開始ポイントを見つける
-        While True
+        While pointWork < logCount1 - 1
           ' Each step moves halfway from the current index toward logCount1 and never moves back.
           ' pointCnt keeps the last sampled index whose time is at or before the window start.
           ' With 100 records the samples are 50, 75, 88 (87.5 rounds to even) and so on, until a
-          ' sampled record falls after the start.
+          ' sampled record falls after the start or the last record is sampled.
           pointWork = pointWork + (logCount1 - pointWork) / 2
           datetime = BitConverter.ToInt32(sorceBuf1, position + (datesize * pointWork))
 
@@ -833,7 +833,7 @@ Public Class frmMergeLog
             ' one block onto the end of resBuf.
             ReDim Preserve resBuf(resBuf.Length - 1 + sorceBuf2.Length - 1 - position)
             Buffer.BlockCopy(sorceBuf2, position, resBuf, resBuf.Length - (sorceBuf2.Length - 1 - position), sorceBuf2.Length - 1 - position)
-            totalLogCount += logCount2 - count
+            totalLogCount += logCount2 - count + 1
             Exit For
           End If
 
