@@ -23,6 +23,11 @@ Public Class StartupTests
                                                                          CStr(frm.JapaneseJToolStripMenuItem.Enabled)}), String())
         frm.Invoke(Sub() frm.Close())
         Assert.True(app.Join(30000))
+        ' Mono posts the ended program's quit message to this thread: take it here, before a later
+        ' test's dialog does.
+        For i As Integer = 1 To 4
+            Application.DoEvents()
+        Next
 
         Dim expected As New Resources.ResourceManager(resources, GetType(Form1).Assembly)
         Assert.Equal(expected.GetString("TAITL"), captions(0))
