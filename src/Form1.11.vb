@@ -275,7 +275,7 @@ Partial Public Class Form1
             Dim minRec As Long
             If index <= scanSize Then
                 minRec = 0
-                floarIndex = scanSize - index
+                floarIndex = index
 
             Else
                 minRec = index - scanSize
@@ -353,7 +353,7 @@ Partial Public Class Form1
                     recNum = i
                     exitFlg = True
                     Exit For
-                ElseIf checkDate > serchDate Then
+                ElseIf CDate(checkDate) > CDate(serchDate) Then
                     recNum = i
                     exitFlg = True
                     ' With no exact match, the caller gets the time of the record that was
@@ -425,29 +425,31 @@ Partial Public Class Form1
     ''' current position.
     ''' </summary>
     Private Sub DataGridView1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles DataGridView1.Scroll
-        If e.ScrollOrientation = ScrollOrientation.VerticalScroll Then
-            ' bScroll is re-armed only in the middle band, so the jump made after a reload cannot
-            ' immediately trigger another one.
-            If 25 < e.NewValue AndAlso e.NewValue < 3575 Then
-                bScroll = True
+        ' The first shown row is read from the vertical offset (rows are a fixed 21 px), because Mono
+        ' raises every grid scroll as HorizontalScroll with a pixel value in e.NewValue. A horizontal
+        ' scroll finds the row unchanged.
+        Dim iTopRow As Integer = DataGridView1.VerticalScrollingOffset \ DataGridView1.RowTemplate.Height
+        ' bScroll is re-armed only in the middle band, so the jump made after a reload cannot
+        ' immediately trigger another one.
+        If 25 < iTopRow AndAlso iTopRow < 3575 Then
+            bScroll = True
+        End If
+        If bScroll Then
+            If (iTopRow >= 3575) Then
+                bScroll = False
+                dispIndex = iTopRow
+                ReloadTimer.Enabled = True
+                Exit Sub
             End If
-            If bScroll Then
-                If (e.NewValue >= 3575) Then
-                    bScroll = False
-                    dispIndex = e.NewValue
-                    ReloadTimer.Enabled = True
-                    Exit Sub
-                End If
-            End If
+        End If
 
-            If bScroll Then
-                ' At the top, a reload is requested only when the block does not already begin at
-                ' record 0.
-                If (g_currentRecord <> 0 AndAlso e.NewValue < 25) Then
-                    bScroll = False
-                    dispIndex = 0
-                    ReloadTimer.Enabled = True
-                End If
+        If bScroll Then
+            ' At the top, a reload is requested only when the block does not already begin at
+            ' record 0.
+            If (g_currentRecord <> 0 AndAlso iTopRow < 25) Then
+                bScroll = False
+                dispIndex = 0
+                ReloadTimer.Enabled = True
             End If
         End If
     End Sub
