@@ -7,10 +7,10 @@ Partial Public Class Form1
         Dim intCnt As Integer
         Dim bolUpdate As Boolean = False
         Dim bolFindMemoList As Boolean = False
-        ' Only the first matching memo entry is replaced. If none matches, a new entry is
-        ' appended.
+        ' Only the first entry that begins with the date is replaced. If none matches, a new
+        ' entry is appended.
         For intCnt = 0 To g_arListMemo.Count - 1
-            If g_arListMemo(intCnt).ToString().IndexOf(strSearchDate) = 1 Then
+            If g_arListMemo(intCnt).ToString().IndexOf(strSearchDate) = 0 Then
                 g_arListMemo(intCnt) = strSearchDate + "," + strComment
                 bolFindMemoList = True
                 Exit For

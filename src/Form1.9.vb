@@ -98,6 +98,8 @@ Partial Public Class Form1
                 sw.WriteLine(New Date(630822816000000000).ToString(g_cInitData.DateFormatString + " HH:mm:ss") & "," & txt_FileMemo.Text.Trim)
             End If
             sw.Close()
+            ' 保存済みの行は未保存の変更として数えない（終了・再読込で再度保存を尋ねない）
+            dvData.Table.AcceptChanges()
         Catch ex As IO.IOException
             MessageBox.Show(MsgStrAdjustment(rm.getString("M_ACC_ERR")), rm.getString("TAITL"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End Try
