@@ -19,8 +19,16 @@ Public Class StartupTests
             frm = Application.OpenForms.OfType(Of Form1).FirstOrDefault(Function(f) Not before.Contains(f) AndAlso f.Visible)
         Loop
         Assert.NotNull(frm)
-        Dim captions() As String = CType(frm.Invoke(Function() New String() {frm.Text, frm.TSM_FILE.Text, frm.lab_Type_H.Text, _
-                                                                         CStr(frm.JapaneseJToolStripMenuItem.Enabled)}), String())
+        ' Mono shows the form before its Load has run, so the captions are read until they are the
+        ' expected ones, or the time is up.
+        Dim expected As New Resources.ResourceManager(resources, GetType(Form1).Assembly)
+        Dim want() As String = {expected.GetString("TAITL"), expected.GetString("M_FILE"), expected.GetString("PROCODE"), CStr(lang = 1)}
+        Dim captions() As String
+        Do
+            Thread.Sleep(100)
+            captions = CType(frm.Invoke(Function() New String() {frm.Text, frm.TSM_FILE.Text, frm.lab_Type_H.Text, _
+                                                                CStr(frm.JapaneseJToolStripMenuItem.Enabled)}), String())
+        Loop Until captions.SequenceEqual(want) OrElse Now > limit
         frm.Invoke(Sub() frm.Close())
         Assert.True(app.Join(30000))
         ' Mono posts the ended program's quit message to this thread: take it here, before a later
@@ -29,11 +37,7 @@ Public Class StartupTests
             Application.DoEvents()
         Next
 
-        Dim expected As New Resources.ResourceManager(resources, GetType(Form1).Assembly)
-        Assert.Equal(expected.GetString("TAITL"), captions(0))
-        Assert.Equal(expected.GetString("M_FILE"), captions(1))
-        Assert.Equal(expected.GetString("PROCODE"), captions(2))
-        Assert.Equal(CStr(lang = 1), captions(3))
+        Assert.Equal(want, captions)
         ResetIni()
     End Sub
 
