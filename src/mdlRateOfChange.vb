@@ -104,6 +104,7 @@ Public Module mdlRateOfChange
                         Exit For
                     End If
                 Next
+                Exit For
             End If
         Next
 
@@ -134,7 +135,7 @@ Public Module mdlRateOfChange
         Dim Y As Single
 
         'Y軸開始座標を取得
-        Form1.getGraphViewAreaValue(StartX, StartY, EndX, EndY, Width, Hight)
+        Form1.getGraphViewAreaValue(StartY, EndY, StartX, EndX, Width, Hight)
 
         ' Y is the bottom of the plot area and temperatures are drawn upward from it. Example: min
         ' 0, max 100, Hight 200, a 25 degree reading sits 50 pixels above Y. g_dGraTempMax must
@@ -321,7 +322,7 @@ Public Module mdlRateOfChange
         Dim Y As Single
 
         'Y軸開始座標を取得
-        Form1.getGraphViewAreaValue(StartX, StartY, EndX, EndY, Hight, Width)
+        Form1.getGraphViewAreaValue(StartY, EndY, StartX, EndX, Width, Hight)
 
         Y = StartY + Hight
 
