@@ -329,6 +329,9 @@ Partial Public Class Form1
         g_pGraNow.X = 50
         g_pGraNow.Y = 0
         g_dGraHour_old = 0
+        ' 湿度軸の範囲も設定欄の値から取る（未設定の0～0ではグラフ描画が0除算になる）
+        g_dGraHumiMin = Convert.ToDouble(nup_Graph_Humi_Min.Value)
+        g_dGraHumiMax = Convert.ToDouble(nup_Graph_Humi_Max.Value)
     End Sub
 
     'リストの列名と表示列の設定
