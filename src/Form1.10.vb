@@ -587,11 +587,11 @@ Partial Public Class Form1
     End Sub
 #End Region
 
-    Public Sub MaxMinJudge(ByVal str As String, ByRef Max As Integer, ByRef Min As Integer)
-        Dim int As Integer
-        ' Text that is not an integer leaves both bounds unchanged. With Max 10 and Min 3, "12"
-        ' gives Max 12 and "2" gives Min 2.
-        If Integer.TryParse(str, int) Then
+    Public Sub MaxMinJudge(ByVal str As String, ByRef Max As Double, ByRef Min As Double)
+        Dim int As Double
+        ' Text that is not a number leaves both bounds unchanged. With Max 10 and Min 3, "12.5"
+        ' gives Max 12.5 and "2" gives Min 2.
+        If Double.TryParse(str, int) Then
             If int > Max Then Max = int
             If int < Min Then Min = int
         End If

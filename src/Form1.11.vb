@@ -127,6 +127,13 @@ Partial Public Class Form1
         Dim dataRecCount As Long
 
         Try
+            ' CSVログはバイナリでないため、読込済みのリストのレコードを使う
+            If String.Compare(Path.GetExtension(g_strFullName), G_sCSV_Log, True) = 0 Then
+                For Each dr As DataRow In g_dTb1.Rows
+                    g_dTb2.ImportRow(dr)
+                Next
+                Exit Sub
+            End If
             Dim FS As New System.IO.FileStream(g_strFullName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             ' A file larger than Integer.MaxValue bytes overflows CInt and ends in the error
             ' message below.

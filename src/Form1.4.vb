@@ -80,7 +80,14 @@ Partial Public Class Form1
             Dim st_date As String = DateAdd(DateInterval.Second, 0, DateSerial(2007, 1, 1))
             Dim en_date As String = DateAdd(DateInterval.Second, 0, DateSerial(2007, 1, 1))
 
-            SelectData2 = Data_load(st_date, en_date)
+            If String.Compare(Path.GetExtension(g_strFullName), G_sCSV_Log, True) = 0 Then
+                Dim cCSV As New clsCSVDataLoad
+                cCSV.SettingDatas = New clsCSVDataLoad.SettingData With {.Form1 = Me, .StrFileName = g_strFullName}
+                SelectData2 = cCSV.Load_CSV()
+                If SelectData2 Then st_date = cCSV.SettingDatas.strStartDateTimeInfo : en_date = cCSV.SettingDatas.strEndDateTimeInfo
+            Else
+                SelectData2 = Data_load(st_date, en_date)
+            End If
             If SelectData2 Then
                 Me.Text = rm.getString("TAITL") & " - " & Path.GetFileName(g_strFullName).Trim()
             Else

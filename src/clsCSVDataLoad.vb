@@ -186,8 +186,8 @@ Public Class clsCSVDataLoad
                 Exit Function
             End If
             Call Set_CSV_Exp()
-        Else
-            Call Set_CSV_WM()
+        ElseIf (Set_CSV_WM() = False) Then
+            Exit Function
         End If
 
         Load_CSV = True
@@ -421,7 +421,7 @@ Public Class clsCSVDataLoad
                         MsgStrAdjustment(rm.getString("FILE_LENGTH_ERR")), rm.getString("TAITL"), _
                         MessageBoxButtons.OK, _
                         MessageBoxIcon.Exclamation)
-                    Exit Function
+                    Return False
                 End If
                 Dim retBuf As Double
                 If (i = 1) Then
@@ -556,6 +556,7 @@ Public Class clsCSVDataLoad
             g_dGraTempMin = Convert.ToDouble(.Form1.nup_Graph_Temp_Min.Value)
             g_dGraTempMax = Convert.ToDouble(.Form1.nup_Graph_Temp_Max.Value)
         End With
+        Return True
     End Function
     Private Function Set_CSV_Exp()
         Dim i, j As Integer
