@@ -662,7 +662,7 @@ Public Class Form4
                 fs.Close()
                 fs = Nothing
                 ' A completed For leaves i at lngMaxRecCnt + 1, which ends the part loop.
-                If i >= lngMaxRecCnt Then
+                If i > lngMaxRecCnt Then
                     Exit Do
                 End If
                 lngFileCount += 1
