@@ -11,12 +11,6 @@ Public Class ListAndMemoTests
         Return log.ToLower.Replace(".clg", "m.clg")
     End Function
 
-    ''' <summary>What a form says: its controls' text and, for Mono's message box, its message.</summary>
-    Private Shared Function Said(ByVal f As Form) As String
-        Dim msg As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Return AllText(f) & If(msg Is Nothing, "", vbLf & CStr(msg.GetValue(f)))
-    End Function
-
     Private Shared Sub Pump(ByVal done As Func(Of Boolean))
         Dim limit As Date = Now.AddSeconds(20)
         Do Until done() OrElse Now > limit
@@ -37,7 +31,7 @@ Public Class ListAndMemoTests
         Dim seen As New List(Of String)
         WithDialogs(Sub(f)
                         If TypeOf f Is Form2 Then Return
-                        seen.Add(Said(f))
+                        seen.Add(AllText(f))
                         Dim b As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(c) c.Text = button)
                         If b Is Nothing Then f.Close() Else b.PerformClick()
                     End Sub, action)

@@ -5,17 +5,6 @@ Public Class MergeAndMenuTests
 
     Private Const T0 As Integer = 536457600   ' 2024/01/01 00:00:00
 
-    ''' <summary>
-    ''' Mono posts the WM_QUIT of an application run on another thread (StartupTests) to the queue
-    ''' of the thread that first used Windows Forms, this one; each would end the next modal loop
-    ''' at once. DoEvents takes at most one per call.
-    ''' </summary>
-    Public Sub New()
-        For i As Integer = 1 To 4
-            Application.DoEvents()
-        Next
-    End Sub
-
     <Fact>
     Public Sub MergeMenu_PickAndDrop_WritesCombLogThatForm1Opens()
         Dim frm As Form1 = LoadedForm1()

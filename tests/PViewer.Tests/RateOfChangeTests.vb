@@ -31,30 +31,9 @@ Public Class RateOfChangeTests
         Return file
     End Function
 
-    ''' <summary>
-    ''' LoadedForm1, ready for a user. Each start run on another thread (StartupTests) leaves Mono a
-    ''' quit message for this thread, which ends the next modal loop at once and leaves every form
-    ''' disabled: throwaway dialogs take those until one is answered, and the form is enabled again.
-    ''' </summary>
-    Private Shared Function UsableForm1() As Form1
-        Dim frm As Form1 = LoadedForm1()
-        Dim answered As Boolean = False
-        For tries As Integer = 1 To 5
-            Using absorb As New Form
-                WithDialogs(Sub(f)
-                                answered = True
-                                f.Close()
-                            End Sub, Sub() absorb.ShowDialog())
-            End Using
-            If answered Then Exit For
-        Next
-        frm.Enabled = True
-        Return frm
-    End Function
-
     ''' <summary>Opens the log from the list view, as File > Open does.</summary>
     Private Shared Function ListOf(ByVal file As String) As Form1
-        Dim frm As Form1 = UsableForm1()
+        Dim frm As Form1 = LoadedForm1()
         If frm.cmd_List.Enabled Then frm.cmd_List.PerformClick()
         CallPrivate(frm, "OpenLogFile", file)
         Return frm
@@ -106,23 +85,6 @@ Public Class RateOfChangeTests
             Find(Of NumericUpDown)(dlg, "nud_StartTemp" & n).Value = extreme0.Value
             Find(Of NumericUpDown)(dlg, "nud_EndTemp" & n).Value = extreme1.Value
         End If
-    End Sub
-
-    ''' <summary>What a dialog or message box says: Mono's message box draws its text, kept in msgbox_text.</summary>
-    Private Shared Function WhatItSays(ByVal f As Form) As String
-        Dim text As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Return AllText(f) & vbLf & If(text Is Nothing, "", CStr(text.GetValue(f)))
-    End Function
-
-    ''' <summary>Presses the button with the given text on a dialog or message box.</summary>
-    Private Shared Sub Press(ByVal f As Form, ByVal text As String)
-        Dim b As Button = Nothing
-        Dim walk As Action(Of Control) = Sub(c)
-                                             If TypeOf c Is Button AndAlso c.Text = text Then b = DirectCast(c, Button)
-                                             For Each k As Control In c.Controls : walk(k) : Next
-                                         End Sub
-        walk(f)
-        b.PerformClick()
     End Sub
 
     <Fact>
@@ -191,7 +153,7 @@ Public Class RateOfChangeTests
             SetRow(dlg, 1, 20, 80)
             Dim said As String = ""
             WithDialogs(Sub(f)
-                            said = WhatItSays(f)
+                            said = AllText(f)
                             Press(f, "OK")
                         End Sub, Sub() dlg.cmd_Ok.PerformClick())
 
@@ -227,7 +189,7 @@ Public Class RateOfChangeTests
             ' Clear asks first; Cancel keeps the edit, OK goes back to the pattern's own ranges.
             Dim asked As String = ""
             WithDialogs(Sub(f)
-                            asked = WhatItSays(f)
+                            asked = AllText(f)
                             Press(f, "Cancel")
                         End Sub, Sub() frm.cmd_RCEditClear.PerformClick())
             Assert.Contains(rm.GetString("T_EDIT_CLEAR"), asked)
@@ -245,7 +207,7 @@ Public Class RateOfChangeTests
     <InlineData(True, 0, 10)>
     <InlineData(False, 20, 20)>
     Public Sub RCEdit_RefusesEqualTemperaturesOrAnEndNotAfterTheStart(ByVal temperatureRow As Boolean, ByVal startMinute As Integer, ByVal endMinute As Integer)
-        UsableForm1()
+        LoadedForm1()
         g_dGraFrom = New Date(2024, 1, 1) : g_dGraHour = 3
         InitRCEditData()
         Dim kept As g_StruRCEditData = g_RCEditData(0)
@@ -257,7 +219,7 @@ Public Class RateOfChangeTests
             Find(Of DateTimePicker)(dlg, "dtp_EndTime_T1").Value = New Date(2024, 1, 1, 0, endMinute, 0)
             Dim said As String = ""
             WithDialogs(Sub(f)
-                            said = WhatItSays(f)
+                            said = AllText(f)
                             Press(f, "OK")
                         End Sub, Sub() dlg.cmd_Ok.PerformClick())
             Assert.Contains(rm.GetString("RCINF_EDIT_ERR"), said)
@@ -271,7 +233,7 @@ Public Class RateOfChangeTests
         Dim frm As Form1 = GraphOf(StepLog(False))
         Dim said As New List(Of String)
         WithDialogs(Sub(f)
-                        said.Add(WhatItSays(f))
+                        said.Add(AllText(f))
                         Press(f, "OK")
                     End Sub, Sub()
                                  frm.TSM_Disp_RC_Ptn2.PerformClick()

@@ -21,50 +21,12 @@ Public Class SettingsTests
             put(512 + k * 12, t0 + k * 60) : put(516 + k * 12, &H80000003) : put(520 + k * 12, 200 + ((200 + 10 * k) << 16))
         Next
         IO.File.WriteAllBytes(file, buf)
-        Dim frm As Form1 = UsableForm1()
+        Dim frm As Form1 = LoadedForm1()
         If frm.cmd_List.Enabled Then frm.cmd_List.PerformClick()
         CallPrivate(frm, "OpenLogFile", file)
         frm.cmd_Graph.PerformClick()
         Return frm
     End Function
-
-    ''' <summary>
-    ''' LoadedForm1, ready for a user. Each start run on another thread (StartupTests) leaves Mono a
-    ''' quit message for this thread, which ends the next modal loop at once and leaves every form
-    ''' disabled: throwaway dialogs take those until one is answered, and the form is enabled again.
-    ''' </summary>
-    Private Shared Function UsableForm1() As Form1
-        Dim frm As Form1 = LoadedForm1()
-        Dim answered As Boolean = False
-        For tries As Integer = 1 To 5
-            Using absorb As New Form
-                WithDialogs(Sub(f)
-                                answered = True
-                                f.Close()
-                            End Sub, Sub() absorb.ShowDialog())
-            End Using
-            If answered Then Exit For
-        Next
-        frm.Enabled = True
-        Return frm
-    End Function
-
-    ''' <summary>What a dialog or message box says: Mono's message box draws its text, kept in msgbox_text.</summary>
-    Private Shared Function WhatItSays(ByVal f As Form) As String
-        Dim text As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Return AllText(f) & vbLf & If(text Is Nothing, "", CStr(text.GetValue(f)))
-    End Function
-
-    ''' <summary>Presses the button with the given text on a dialog or message box.</summary>
-    Private Shared Sub Press(ByVal f As Form, ByVal text As String)
-        Dim b As Button = Nothing
-        Dim walk As Action(Of Control) = Sub(c)
-                                             If TypeOf c Is Button AndAlso c.Text = text Then b = DirectCast(c, Button)
-                                             For Each k As Control In c.Controls : walk(k) : Next
-                                         End Sub
-        walk(f)
-        b.PerformClick()
-    End Sub
 
     ''' <summary>Pixels of exactly this colour in the drawn graph.</summary>
     Private Shared Function PixelsOf(ByVal frm As Form1, ByVal c As Color) As Integer
@@ -126,7 +88,7 @@ Public Class SettingsTests
         Dim stillOpen As Boolean
         WithDialogs(Sub(f)
                         If TypeOf f IsNot Form3 Then
-                            warned = WhatItSays(f)
+                            warned = AllText(f)
                             Press(f, "OK")
                             Return
                         End If
@@ -150,7 +112,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub LanguageMenu_AsksFirst_OkSwitchesAndSaves_ANewStartReadsIt_CancelKeepsIt()
         ResetIni()
-        Dim frm As Form1 = UsableForm1()
+        Dim frm As Form1 = LoadedForm1()
         If frm.cmd_List.Enabled Then frm.cmd_List.PerformClick()
         Dim japanese As New Resources.ResourceManager("P_Viewer.P-Viewer", GetType(Form1).Assembly)
         Dim english As New Resources.ResourceManager("P_Viewer.P-Viewer_en", GetType(Form1).Assembly)
@@ -161,7 +123,7 @@ Public Class SettingsTests
         Try
             Dim asked As String = ""
             WithDialogs(Sub(f)
-                            asked = WhatItSays(f)
+                            asked = AllText(f)
                             Press(f, "Cancel")
                         End Sub, Sub() frm.EnglishEToolStripMenuItem.PerformClick())
             Assert.Contains(japanese.GetString("T_LANGUAGE_CHG"), asked)

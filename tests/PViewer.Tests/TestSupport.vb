@@ -80,14 +80,30 @@ Friend Module TestSupport
         End Try
     End Sub
 
-    ''' <summary>The text of every control on a form, for checking what a dialog says.</summary>
+    ''' <summary>
+    ''' What a dialog says: the text of every control on it and, for Mono's message box, which draws
+    ''' its message, that message (msgbox_text).
+    ''' </summary>
     Friend Function AllText(ByVal parent As Control) As String
         Dim s As String = parent.Text
+        Dim msg As FieldInfo = parent.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If msg IsNot Nothing Then s &= vbLf & CStr(msg.GetValue(parent))
         For Each c As Control In parent.Controls
             s &= vbLf & AllText(c)
         Next
         Return s
     End Function
+
+    ''' <summary>Presses the button with the given text on a dialog or message box.</summary>
+    Friend Sub Press(ByVal f As Form, ByVal text As String)
+        Dim b As Button = Nothing
+        Dim walk As Action(Of Control) = Sub(c)
+                                             If TypeOf c Is Button AndAlso c.Text = text Then b = DirectCast(c, Button)
+                                             For Each k As Control In c.Controls : walk(k) : Next
+                                         End Sub
+        walk(f)
+        b.PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Under the test host the program's folder (Application.StartupPath) is the host's: the shipped
