@@ -186,7 +186,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTime.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTime.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTime.TabIndex = 4
-        Me.nud_StartTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTime_H2
         '
@@ -452,7 +451,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTemp5.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp5.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp5.TabIndex = 68
-        Me.nud_StartTemp5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_EndTemp5
         '
@@ -465,7 +463,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTemp5.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp5.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp5.TabIndex = 71
-        Me.nud_EndTemp5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_StartTemp4
         '
@@ -478,7 +475,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTemp4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp4.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp4.TabIndex = 55
-        Me.nud_StartTemp4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTemp5
         '
@@ -500,7 +496,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTemp3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp3.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp3.TabIndex = 42
-        Me.nud_StartTemp3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutEnd5
         '
@@ -522,7 +517,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTemp2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp2.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp2.TabIndex = 29
-        Me.nud_StartTemp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_StartTemp1
         '
@@ -535,7 +529,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTemp1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp1.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp1.TabIndex = 16
-        Me.nud_StartTemp1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTemp5
         '
@@ -602,7 +595,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTemp4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp4.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp4.TabIndex = 58
-        Me.nud_EndTemp4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTemp2
         '
@@ -678,7 +670,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTemp3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp3.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp3.TabIndex = 45
-        Me.nud_EndTemp3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutSta2
         '
@@ -719,7 +710,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTemp2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp2.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp2.TabIndex = 32
-        Me.nud_EndTemp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTemp1
         '
@@ -741,7 +731,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTemp1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp1.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp1.TabIndex = 19
-        Me.nud_EndTemp1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTemp2
         '
@@ -868,7 +857,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTempSP1.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTempSP1.TabIndex = 11
         Me.nud_StartTempSP1.Tag = "0"
-        Me.nud_StartTempSP1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTempSP1
         '
@@ -891,7 +879,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTempSP1.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTempSP1.TabIndex = 13
         Me.nud_EndTempSP1.Tag = "0"
-        Me.nud_EndTempSP1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_EndTempSP5
         '
@@ -905,7 +892,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTempSP5.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTempSP5.TabIndex = 65
         Me.nud_EndTempSP5.Tag = "4"
-        Me.nud_EndTempSP5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTempSP2
         '
@@ -937,7 +923,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTempSP2.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTempSP2.TabIndex = 24
         Me.nud_StartTempSP2.Tag = "1"
-        Me.nud_StartTempSP2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_StartTempSP5
         '
@@ -951,7 +936,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTempSP5.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTempSP5.TabIndex = 63
         Me.nud_StartTempSP5.Tag = "4"
-        Me.nud_StartTempSP5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTempSP2
         '
@@ -983,7 +967,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTempSP2.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTempSP2.TabIndex = 26
         Me.nud_EndTempSP2.Tag = "1"
-        Me.nud_EndTempSP2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_EndTempSP4
         '
@@ -997,7 +980,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTempSP4.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTempSP4.TabIndex = 52
         Me.nud_EndTempSP4.Tag = "3"
-        Me.nud_EndTempSP4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTempSP3
         '
@@ -1029,7 +1011,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTempSP3.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTempSP3.TabIndex = 37
         Me.nud_StartTempSP3.Tag = "2"
-        Me.nud_StartTempSP3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_StartTempSP4
         '
@@ -1043,7 +1024,6 @@ Partial Class frmRCDispSet
         Me.nud_StartTempSP4.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTempSP4.TabIndex = 50
         Me.nud_StartTempSP4.Tag = "3"
-        Me.nud_StartTempSP4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTempSP3
         '
@@ -1075,7 +1055,6 @@ Partial Class frmRCDispSet
         Me.nud_EndTempSP3.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTempSP3.TabIndex = 39
         Me.nud_EndTempSP3.Tag = "2"
-        Me.nud_EndTempSP3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'frmRCDispSet
         '

@@ -464,7 +464,6 @@ Partial Class frmRCEdit
         Me.nud_EndTemp5.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp5.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp5.TabIndex = 73
-        Me.nud_EndTemp5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutEnd5
         '
@@ -504,7 +503,6 @@ Partial Class frmRCEdit
         Me.nud_StartTemp5.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp5.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp5.TabIndex = 70
-        Me.nud_StartTemp5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutEnd3
         '
@@ -544,7 +542,6 @@ Partial Class frmRCEdit
         Me.nud_EndTemp4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp4.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp4.TabIndex = 58
-        Me.nud_EndTemp4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutEnd1
         '
@@ -584,7 +581,6 @@ Partial Class frmRCEdit
         Me.nud_StartTemp4.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp4.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp4.TabIndex = 55
-        Me.nud_StartTemp4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutSta4
         '
@@ -624,7 +620,6 @@ Partial Class frmRCEdit
         Me.nud_EndTemp3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp3.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp3.TabIndex = 43
-        Me.nud_EndTemp3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmb_InOutSta2
         '
@@ -664,7 +659,6 @@ Partial Class frmRCEdit
         Me.nud_StartTemp3.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp3.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp3.TabIndex = 40
-        Me.nud_StartTemp3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTemp1
         '
@@ -695,7 +689,6 @@ Partial Class frmRCEdit
         Me.nud_StartTemp1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp1.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp1.TabIndex = 10
-        Me.nud_StartTemp1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_EndTemp2
         '
@@ -708,7 +701,6 @@ Partial Class frmRCEdit
         Me.nud_EndTemp2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp2.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp2.TabIndex = 28
-        Me.nud_EndTemp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_EndTemp1
         '
@@ -739,7 +731,6 @@ Partial Class frmRCEdit
         Me.nud_EndTemp1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_EndTemp1.Size = New System.Drawing.Size(56, 19)
         Me.nud_EndTemp1.TabIndex = 13
-        Me.nud_EndTemp1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'nud_StartTemp2
         '
@@ -752,7 +743,6 @@ Partial Class frmRCEdit
         Me.nud_StartTemp2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.nud_StartTemp2.Size = New System.Drawing.Size(56, 19)
         Me.nud_StartTemp2.TabIndex = 25
-        Me.nud_StartTemp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lab_StartTemp2
         '
