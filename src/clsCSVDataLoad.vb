@@ -537,18 +537,18 @@ Public Class clsCSVDataLoad
                 ' max 35.2 the range is 11 to 46. When max is below min, a fixed 0 to 100 range is
                 ' used.
                 If (Math.Floor(.dblTempMin) - 10 < -99) Then
-                    .Form1.nup_Graph_Temp_Min.Text = -99
+                    .Form1.nup_Graph_Temp_Min.Value = -99
                 Else
-                    .Form1.nup_Graph_Temp_Min.Text = Math.Floor(.dblTempMin) - 10
+                    .Form1.nup_Graph_Temp_Min.Value = Math.Floor(.dblTempMin) - 10
                 End If
                 If (Math.Ceiling(.dblTempMax) + 10 > 999) Then
-                    .Form1.nup_Graph_Temp_Max.Text = 999
+                    .Form1.nup_Graph_Temp_Max.Value = 999
                 Else
-                    .Form1.nup_Graph_Temp_Max.Text = Math.Ceiling(.dblTempMax) + 10
+                    .Form1.nup_Graph_Temp_Max.Value = Math.Ceiling(.dblTempMax) + 10
                 End If
             Else
-                .Form1.nup_Graph_Temp_Min.Text = 0
-                .Form1.nup_Graph_Temp_Max.Text = 100
+                .Form1.nup_Graph_Temp_Min.Value = 0
+                .Form1.nup_Graph_Temp_Max.Value = 100
             End If
 
             ' Value is read back from the control rather than reusing the computed number, so the
@@ -700,18 +700,18 @@ Public Class clsCSVDataLoad
                 ' Same margin rule as the WM layout: floor(min) - 10, no lower than -99, and
                 ' ceil(max) + 10, no higher than 999.
                 If (Math.Floor(.dblTempMin) - 10 < -99) Then
-                    .Form1.nup_Graph_Temp_Min.Text = -99
+                    .Form1.nup_Graph_Temp_Min.Value = -99
                 Else
-                    .Form1.nup_Graph_Temp_Min.Text = Math.Floor(.dblTempMin) - 10
+                    .Form1.nup_Graph_Temp_Min.Value = Math.Floor(.dblTempMin) - 10
                 End If
                 If (Math.Ceiling(.dblTempMax) + 10 > 999) Then
-                    .Form1.nup_Graph_Temp_Max.Text = 999
+                    .Form1.nup_Graph_Temp_Max.Value = 999
                 Else
-                    .Form1.nup_Graph_Temp_Max.Text = Math.Ceiling(.dblTempMax) + 10
+                    .Form1.nup_Graph_Temp_Max.Value = Math.Ceiling(.dblTempMax) + 10
                 End If
             Else
-                .Form1.nup_Graph_Temp_Min.Text = 0
-                .Form1.nup_Graph_Temp_Max.Text = 100
+                .Form1.nup_Graph_Temp_Min.Value = 0
+                .Form1.nup_Graph_Temp_Max.Value = 100
             End If
 
             g_dGraTempMin = Convert.ToDouble(.Form1.nup_Graph_Temp_Min.Value)
