@@ -141,11 +141,6 @@ Public Class CsvExportTests
         Return File.ReadAllLines(Path.Combine(TestDir, name), gc_HtrFile.GetEncoding(CurrentLangID))
     End Function
 
-    Private Shared Sub Drop(ByVal frm As Form1, ByVal file As String)
-        CallPrivate(frm, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), _
-                                                         0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-    End Sub
-
     ''' <summary>Types a file name into the open-file dialog (a form on Mono) and presses Open.</summary>
     Private Shared Sub PickFile(ByVal dlg As Form, ByVal file As String)
         dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso _

@@ -38,10 +38,6 @@ Public Class ListAndMemoTests
         Return seen
     End Function
 
-    Private Shared Sub Drop(ByVal frm As Form1, ByVal file As String)
-        CallPrivate(frm, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-    End Sub
-
     <Fact>
     Public Sub Open_ShowsHeaderRecordsAndMemos()
         Dim frm As Form1 = LoadedForm1()

@@ -180,10 +180,6 @@ Public Class MergeAndMenuTests
         End If
     End Sub
 
-    Private Sub Drop(ByVal target As Control, ByVal file As String)
-        CallPrivate(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-    End Sub
-
     Private Sub Patch(ByVal file As String, ByVal offset As Integer, ByVal value As Integer)
         Dim buf() As Byte = IO.File.ReadAllBytes(file)
         BitConverter.GetBytes(value).CopyTo(buf, offset)

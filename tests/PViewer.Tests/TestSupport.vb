@@ -94,6 +94,11 @@ Friend Module TestSupport
         Return s
     End Function
 
+    ''' <summary>Drops a file on a form, as a user drags it from a file manager.</summary>
+    Friend Sub Drop(ByVal target As Control, ByVal file As String)
+        CallPrivate(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+    End Sub
+
     ''' <summary>Presses the button with the given text on a dialog or message box.</summary>
     Friend Sub Press(ByVal f As Form, ByVal text As String)
         Dim b As Button = Nothing
