@@ -374,6 +374,7 @@ Partial Public Class Form1
             Next
 
             If Not (exitFlg) Then
+                Form2.Hide()
                 Return False
             End If
 
@@ -434,8 +435,11 @@ Partial Public Class Form1
     Private Sub DataGridView1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles DataGridView1.Scroll
         ' The first shown row is read from the vertical offset (rows are a fixed 21 px), because Mono
         ' raises every grid scroll as HorizontalScroll with a pixel value in e.NewValue. A horizontal
-        ' scroll finds the row unchanged.
+        ' scroll finds the row unchanged and is passed over, as a search's jumps to other columns are.
+        Static iLastTopRow As Integer
         Dim iTopRow As Integer = DataGridView1.VerticalScrollingOffset \ DataGridView1.RowTemplate.Height
+        If iTopRow = iLastTopRow Then Exit Sub
+        iLastTopRow = iTopRow
         ' bScroll is re-armed only in the middle band, so the jump made after a reload cannot
         ' immediately trigger another one.
         If 25 < iTopRow AndAlso iTopRow < 3575 Then

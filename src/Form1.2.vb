@@ -77,7 +77,9 @@ Partial Public Class Form1
             Dim dIndex As Double
             Dim sr As StreamReader
             ' コメントファイル読込み XXXXm.clg
-            Dim coFName As String = g_strFullName.ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower)
+            ' Only the file name is lowercased: the folder is kept as given, as file systems that tell
+            ' case apart need it.
+            Dim coFName As String = Path.Combine(Path.GetDirectoryName(g_strFullName), Path.GetFileName(g_strFullName).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
             If System.IO.File.Exists(coFName) Then
                 sr = New StreamReader(coFName)
                 ReadCommentFile(sr, txt_FileMemo.Text)

@@ -67,6 +67,7 @@ Partial Public Class Form1
             Application.DoEvents()
             DataGridView1.ColumnHeadersVisible = True
 
+            ListToFirstColumn()
             g_dTb1.Clear()
 
             'ｶﾗﾑ情報の初期化
@@ -83,8 +84,14 @@ Partial Public Class Form1
             If String.Compare(Path.GetExtension(g_strFullName), G_sCSV_Log, True) = 0 Then
                 Dim cCSV As New clsCSVDataLoad
                 cCSV.SettingDatas = New clsCSVDataLoad.SettingData With {.Form1 = Me, .StrFileName = g_strFullName}
-                SelectData2 = cCSV.Load_CSV()
-                If SelectData2 Then st_date = cCSV.SettingDatas.strStartDateTimeInfo : en_date = cCSV.SettingDatas.strEndDateTimeInfo
+                ' A failed load, told by a message or by an error as Data_load does, leaves no rows,
+                ' as a bad .clg does.
+                Try
+                    SelectData2 = cCSV.Load_CSV()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "ERROR")
+                End Try
+                If SelectData2 Then st_date = cCSV.SettingDatas.strStartDateTimeInfo : en_date = cCSV.SettingDatas.strEndDateTimeInfo Else g_dTb1.Clear()
             Else
                 SelectData2 = Data_load(st_date, en_date)
             End If
@@ -343,10 +350,19 @@ Partial Public Class Form1
     'リストの列名と表示列の設定
     Private Sub SetListName()
         For i As Integer = 5 To 28
-            DataGridView1.Columns(i).HeaderText = g_cListName.GetListNameCOL(i)
+            ' Pressure columns without a name of their own take the log's unit, which
+            ' PresUnitViewSetting set in g_cResxMng.
+            If i >= 27 AndAlso g_cListName.LineName(i) = "" Then
+                DataGridView1.Columns(i).HeaderText = g_cResxMng.strGetCOL(i)
+            Else
+                DataGridView1.Columns(i).HeaderText = g_cListName.GetListNameCOL(i)
+            End If
         Next
         For i As Integer = 0 To DataGridView1.Columns.Count - 1
             DataGridView1.Columns(i).Visible = g_bColFlg(i)
         Next
+        ' The time in the date format of the settings, as the header boxes show it, and in full.
+        DataGridView1.Columns(3).DefaultCellStyle.Format = g_cInitData.DateFormatString & " HH:mm:ss"
+        DataGridView1.AutoResizeColumn(3)
     End Sub
 End Class

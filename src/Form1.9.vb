@@ -53,9 +53,9 @@ Partial Public Class Form1
             For i = 0 To dvData.Count - 1
                 strMemoFileName_bak = strMemoFileName
                 ' Column 31 holds the log file path. The memo file sits next to it with "m" before
-                ' the extension, e.g. "a001.clg" becomes "a001m.clg". The whole path is lowercased
-                ' first.
-                strMemoFileName = dvData(i).Item(31).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower)
+                ' the extension, e.g. "a001.clg" becomes "a001m.clg". Only the file name is lowercased
+                ' first; the folder is kept as given.
+                strMemoFileName = IO.Path.Combine(IO.Path.GetDirectoryName(dvData(i).Item(31)), IO.Path.GetFileName(dvData(i).Item(31)).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
 
                 '一致するか確認
                 If strMemoFileName_bak = strMemoFileName Then
@@ -199,6 +199,17 @@ Partial Public Class Form1
         gc_HtrFile.DictInit()
     End Sub
 
+    ''' <summary>
+    ''' Brings the list back to its first column while its rows are there, before they are dropped:
+    ''' Mono counts hidden columns as scrolled past and would paint the next file's columns from the
+    ''' old one on.
+    ''' </summary>
+    Private Sub ListToFirstColumn()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        DataGridView1.Columns(0).Visible = True
+        DataGridView1.CurrentCell = DataGridView1.CurrentRow.Cells(0)
+    End Sub
+
     'ファイル未選択の状態にする
     Private Sub ClearFileDisp()
         'フォームの情報を初期状態にする
@@ -214,6 +225,7 @@ Partial Public Class Form1
 
 
         'データーを消去する
+        ListToFirstColumn()
         g_dTb1.Clear()
         g_dTb2.Clear()
         For i As Integer = 5 To 28

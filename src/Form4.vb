@@ -120,9 +120,8 @@ Public Class Form4
         ' Time fields are seconds added to this date, e.g. 86400 gives 2007/01/02 00:00:00.
         Dim StartTime As DateTime = DateSerial(2007, 1, 1)        'clgファイル内の通算秒を日時に戻す為の基準日
         Dim bytDataHeader() As Byte
-        ' Here the whole path is lowercased. On Windows paths that still names the same file as in
-        ' Cmd_Run.
-        Dim strOutFileName As String = strInFileName.ToLower.Replace(".clg".ToLower, ".csv")
+        ' Only the file name is lowercased, as in Cmd_Run, so this names the file that Cmd_Run checked.
+        Dim strOutFileName As String = Path.Combine(Path.GetDirectoryName(strInFileName), Path.GetFileName(strInFileName).ToLower.Replace(".clg".ToLower, ".csv"))
         Dim fs As StreamWriter
         Dim fsMemoRead As StreamReader
         Dim strHeaderFileName As String         'ヘッダーファイル名
@@ -203,7 +202,7 @@ Public Class Form4
             '-----------------------------------------------------
             'clgファイル解析用ヘッダーファイル有りならばメモ文取得
             '-----------------------------------------------------
-            strHeaderFileName = strInFileName.ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower)
+            strHeaderFileName = Path.Combine(Path.GetDirectoryName(strInFileName), Path.GetFileName(strInFileName).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
             ' The memo file is the input name with "m" before .clg, e.g. run.clg gives runm.clg.
             ' Without it, strMemo stays empty.
             If File.Exists(strHeaderFileName) Then

@@ -414,8 +414,8 @@ Public Class clsCSVDataLoad
             For i = 1 To strlines.Length - 1
 
                 Dim strline() = strlines(i).Split(",")
-                ' A short row stops the whole load with a message. Rows added before it stay in
-                ' g_dTb1.
+                ' A short row stops the whole load with a message; SelectData2 then drops the rows
+                ' added before it.
                 If (strline.Length < 9) Then
                     MessageBox.Show( _
                         MsgStrAdjustment(rm.getString("FILE_LENGTH_ERR")), rm.getString("TAITL"), _

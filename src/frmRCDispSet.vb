@@ -205,13 +205,20 @@ Public Class frmRCDispSet
             InOutEnd(i).Items.Add(rm.getString("RANGE_OUT"))
         Next
     End Sub
+    ''' <summary>
+    ''' Shows a stored value in a box through Value, kept within the box's range as a Text set keeps
+    ''' it: Mono's NumericUpDown applies only every other Text change.
+    ''' </summary>
+    Private Shared Sub SetNumeric(ByVal box As NumericUpDown, ByVal value As Decimal)
+        box.Value = Math.Min(box.Maximum, Math.Max(box.Minimum, value))
+    End Sub
     '--------------------------------------------------
     '　設定パターンに応じて表示
     '--------------------------------------------------
     Private Sub DispInitData(ByVal PtnIdx As Integer)
         Dim i As Integer
 
-        nud_StartTime.Text = m_InitData.RCStartTime(PtnIdx + 1).ToString
+        SetNumeric(nud_StartTime, m_InitData.RCStartTime(PtnIdx + 1))
         ' A stored DataKind that is not below the item count falls back to the first item.
         If cmb_DataKind.Items.Count > m_InitData.DataKind(PtnIdx + 1) Then
             cmb_DataKind.SelectedIndex = m_InitData.DataKind(PtnIdx + 1)
@@ -226,17 +233,17 @@ Public Class frmRCDispSet
                 UseFlg(i).Checked = False
             End If
 
-            StartTempSP(i).Text = m_InitData.StartTempSP(PtnIdx + 1, i)
-            EndTempSP(i).Text = m_InitData.EndTempSP(PtnIdx + 1, i)
+            SetNumeric(StartTempSP(i), m_InitData.StartTempSP(PtnIdx + 1, i))
+            SetNumeric(EndTempSP(i), m_InitData.EndTempSP(PtnIdx + 1, i))
 
             ' Any ChkKind other than 1 is shown as rate of change.
             If m_InitData.ChkKind(PtnIdx + 1, i) = 1 Then
                 ChkKind_RateChg(i).Checked = False
                 ChkKind_Extreme(i).Checked = True
                 StartTemp(i).Enabled = True
-                StartTemp(i).Text = m_InitData.StartTemp(PtnIdx + 1, i)
+                SetNumeric(StartTemp(i), m_InitData.StartTemp(PtnIdx + 1, i))
                 EndTemp(i).Enabled = True
-                EndTemp(i).Text = m_InitData.EndTemp(PtnIdx + 1, i)
+                SetNumeric(EndTemp(i), m_InitData.EndTemp(PtnIdx + 1, i))
             Else
                 ChkKind_RateChg(i).Checked = True
                 ChkKind_Extreme(i).Checked = False

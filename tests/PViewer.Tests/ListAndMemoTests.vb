@@ -7,10 +7,6 @@ Public Class ListAndMemoTests
 
     Private Const AlarmState As Integer = &HB0000003
 
-    Private Shared Function MemoFile(ByVal log As String) As String
-        Return log.ToLower.Replace(".clg", "m.clg")
-    End Function
-
     Private Shared Sub Pump(ByVal done As Func(Of Boolean))
         Dim limit As Date = Now.AddSeconds(20)
         Do Until done() OrElse Now > limit
@@ -57,6 +53,22 @@ Public Class ListAndMemoTests
         Assert.Equal(5, frm.DataGridView1.Rows.Count)
         Assert.Equal("door opened", frm.DataGridView1.Rows(1).Cells(30).Value)
         Assert.Equal("23.6", frm.DataGridView1.Rows(1).Cells(6).Value)
+    End Sub
+
+    <Fact>
+    Public Sub ListColumns_TimeInTheDateFormatInFull_PressureInTheLogsUnit()
+        Dim frm As Form1 = LoadedForm1()
+        Dim file As String = MakeClg("kpa.clg", 3)
+        Dim bytes() As Byte = IO.File.ReadAllBytes(file)
+        ' Item 2 becomes an external pressure in kPa (descriptor byte 4 = 20).
+        Call New Byte() {3, 2, 0, 0, 20, 2, 1, 0}.CopyTo(bytes, 168)
+        IO.File.WriteAllBytes(file, bytes)
+        CallPrivate(frm, "OpenLogFile", file)
+
+        Dim time As DataGridViewColumn = frm.DataGridView1.Columns(3)
+        Assert.Equal("2024/01/01 00:00:00", frm.DataGridView1.Rows(0).Cells(3).FormattedValue)
+        Assert.True(time.Width >= time.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True))
+        Assert.Equal(rm.GetString("COL20k"), frm.DataGridView1.Columns(28).HeaderText)
     End Sub
 
     <Fact>
@@ -127,6 +139,7 @@ Public Class ListAndMemoTests
         frm.dtp_SearchDate_T.Value = New Date(2024, 1, 6, 23, 0, 0)
         frm.cmd_Search_L.PerformClick()
         Assert.Equal(New Date(2024, 1, 5, 12, 1, 0), RowTime(frm))
+        Assert.False(P_Viewer.My.MyProject.Forms.Form2.Visible)
     End Sub
 
     <Fact>
@@ -156,6 +169,48 @@ Public Class ListAndMemoTests
         Assert.Equal(New Date(2024, 1, 3, 12, 0, 0), RowTime(frm))
         frm.cmd_ComBef_L.PerformClick()
         Assert.Equal("early", frm.DataGridView1.CurrentRow.Cells(30).Value)
+    End Sub
+
+    ''' <summary>A 5000-record log with memos at records 100, 120 and 4500.</summary>
+    Private Shared Function MemoLog(ByVal name As String) As String
+        Dim file As String = MakeClg(name, 5000)
+        IO.File.WriteAllText(MemoFile(file), "2024/01/01 01:40:00,a" & vbLf & "2024/01/01 02:00:00,b" & vbLf & "2024/01/04 03:00:00,c" & vbLf)
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub MemoButtons_FromAScrolledList_StepToTheNextAndPreviousMemo()
+        Dim frm As Form1 = LoadedForm1()
+        CallPrivate(frm, "OpenLogFile", MemoLog("scrolled.clg"))
+        Application.DoEvents()
+        frm.DataGridView1.FirstDisplayedScrollingRowIndex = 100
+        frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(100).Cells(3)
+        frm.cmd_ComNext_L.PerformClick()
+        Pump(Function() Not frm.ReloadTimer.Enabled)
+        Assert.Equal(New Date(2024, 1, 1, 2, 0, 0), RowTime(frm))
+        frm.cmd_ComBef_L.PerformClick()
+        Pump(Function() Not frm.ReloadTimer.Enabled)
+        Assert.Equal(New Date(2024, 1, 1, 1, 40, 0), RowTime(frm))
+    End Sub
+
+    <Fact>
+    Public Sub MemoSearch_ThenOpeningALog_PaintsTheNewLogWithoutError()
+        Dim frm As Form1 = LoadedForm1()
+        CallPrivate(frm, "OpenLogFile", MemoLog("search1.clg"))
+        frm.cmd_ComNext_L.PerformClick()
+        frm.cmd_ComNext_L.PerformClick()
+        Application.DoEvents()
+        Dim errors As New List(Of Exception)
+        Dim record As Threading.ThreadExceptionEventHandler = Sub(o, e) errors.Add(e.Exception)
+        AddHandler Application.ThreadException, record
+        Try
+            CallPrivate(frm, "OpenLogFile", MakeClg("search2.clg", 7))
+            frm.Refresh()
+        Finally
+            RemoveHandler Application.ThreadException, record
+        End Try
+        Assert.Empty(errors)
+        Assert.Equal(7, frm.DataGridView1.Rows.Count)
     End Sub
 
     <Fact>

@@ -128,7 +128,7 @@ Public Class MergeAndMenuTests
     Public Sub FileExit_AsksToSaveAnEditedMemoThenCloses(ByVal reply As DialogResult, ByVal saved As String)
         LoadedForm1()
         Dim file As String = MakeClg("exit.clg", 3)
-        Dim memo As String = file.ToLower.Replace(".clg", "m.clg")
+        Dim memo As String = MemoFile(file)
         Dim log As New List(Of String)
         Dim frm As New Form1
         frm.Show()

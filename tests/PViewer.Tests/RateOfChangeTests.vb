@@ -142,6 +142,38 @@ Public Class RateOfChangeTests
     End Sub
 
     <Fact>
+    Public Sub RCDisplaySettings_SwitchingPatternsShowsAndSavesEachPatternsOwnValues()
+        ResetIni()
+        Dim saved As InitData = g_cInitData
+        g_cInitData = New InitData
+        ListOf(StepLog())
+        g_cInitData.RCStartTime(1) = 5
+        g_cInitData.UseFlg(1, 0) = True
+        g_cInitData.StartTempSP(1, 0) = 80
+        g_cInitData.EndTempSP(1, 0) = 30
+        Try
+            Using dlg As New frmRCDispSet
+                dlg.Show()
+                dlg.cmb_Pattern.SelectedIndex = 1
+                Assert.Equal({0D, 0D}, {dlg.nud_StartTime.Value, Find(Of NumericUpDown)(dlg, "nud_StartTempSP1").Value})
+                ' Typed, as a user does.
+                dlg.nud_StartTime.Text = "3"
+                Find(Of CheckBox)(dlg, "chk_Use2").Checked = True
+                Find(Of NumericUpDown)(dlg, "nud_StartTempSP2").Text = "20"
+                Find(Of NumericUpDown)(dlg, "nud_EndTempSP2").Text = "60"
+                dlg.cmd_Ok.PerformClick()
+            End Using
+            Dim back As New InitData
+            Assert.Equal({5, 3}, {back.RCStartTime(1), back.RCStartTime(2)})
+            Assert.Equal({80.0F, 30.0F}, {back.StartTempSP(1, 0), back.EndTempSP(1, 0)})
+            Assert.Equal({0.0F, 0.0F, 20.0F, 60.0F}, {back.StartTempSP(2, 0), back.EndTempSP(2, 0), back.StartTempSP(2, 1), back.EndTempSP(2, 1)})
+        Finally
+            ResetIni()
+            g_cInitData = saved
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RCDisplaySettings_UsedRowWithEqualSetPointsIsRefusedOnItsPattern_AndCancelSavesNothing()
         Dim ini As String = ResetIni()
         ListOf(StepLog())

@@ -8,7 +8,8 @@ Imports System.Reflection
 ''' </summary>
 Friend Module TestSupport
 
-    Friend ReadOnly TestDir As String = Path.Combine(Path.GetTempPath(), "pviewer-tests")
+    ''' <summary>The logs' folder, named with capitals: the program must keep a folder's case.</summary>
+    Friend ReadOnly TestDir As String = Path.Combine(Path.GetTempPath(), "PViewer-Tests")
 
     ''' <summary>
     ''' A .clg log with an external temperature (column 6) and a humidity (column 8) item. Record k
@@ -37,8 +38,13 @@ Friend Module TestSupport
             BitConverter.GetBytes(CShort(500)).CopyTo(buf, pos + 10)
         Next
         IO.File.WriteAllBytes(file, buf)
-        IO.File.Delete(file.ToLower.Replace(".clg", "m.clg"))
+        IO.File.Delete(MemoFile(file))
         Return file
+    End Function
+
+    ''' <summary>The memo file beside a log: its file name lowercased, with "m" before .clg.</summary>
+    Friend Function MemoFile(ByVal log As String) As String
+        Return Path.Combine(Path.GetDirectoryName(log), Path.GetFileName(log).ToLower.Replace(".clg", "m.clg"))
     End Function
 
     ''' <summary>Calls a member of the program that only its own handlers reach.</summary>
