@@ -93,7 +93,8 @@ Public Class Form4
             Me.Enabled = False
             MakeCsvClg()                        'clg変換実施
 
-            .Close()
+            ' Hidden, not closed: Mono ignores Close on a form while another (this one) is modal.
+            .Hide()
             Me.Enabled = True
             Me.Focus()
 

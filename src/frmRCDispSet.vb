@@ -207,10 +207,14 @@ Public Class frmRCDispSet
     End Sub
     ''' <summary>
     ''' Shows a stored value in a box through Value, kept within the box's range as a Text set keeps
-    ''' it: Mono's NumericUpDown applies only every other Text change.
+    ''' it: Mono's NumericUpDown applies only every other Text change. Mono also keeps the first text
+    ''' typed into a box out of Value until the box has changed its own text once, so an unchanged
+    ''' value is first set through another one.
     ''' </summary>
     Private Shared Sub SetNumeric(ByVal box As NumericUpDown, ByVal value As Decimal)
-        box.Value = Math.Min(box.Maximum, Math.Max(box.Minimum, value))
+        value = Math.Min(box.Maximum, Math.Max(box.Minimum, value))
+        If box.Value = value Then box.Value = If(value = box.Maximum, box.Minimum, box.Maximum)
+        box.Value = value
     End Sub
     '--------------------------------------------------
     '　設定パターンに応じて表示

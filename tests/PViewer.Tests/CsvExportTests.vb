@@ -35,6 +35,7 @@ Public Class CsvExportTests
 
         Assert.Equal(openLog & "|0012000345|True", prefilled)
         Assert.Empty(seen)
+        Assert.False(Application.OpenForms.OfType(Of Form2).Any(Function(f) f.Visible))
         Dim lines() As String = ReadCsv("exp_open.csv")
         Assert.Equal(5 + 4, lines.Length)
         Assert.Equal("2024/01/01 00:00:00," & rm.GetString("STAT_RUN") & ",23.5,50.0,", lines(5))

@@ -147,20 +147,22 @@ Public Class RateOfChangeTests
         Dim saved As InitData = g_cInitData
         g_cInitData = New InitData
         ListOf(StepLog())
-        g_cInitData.RCStartTime(1) = 5
-        g_cInitData.UseFlg(1, 0) = True
-        g_cInitData.StartTempSP(1, 0) = 80
-        g_cInitData.EndTempSP(1, 0) = 30
         Try
             Using dlg As New frmRCDispSet
                 dlg.Show()
-                dlg.cmb_Pattern.SelectedIndex = 1
-                Assert.Equal({0D, 0D}, {dlg.nud_StartTime.Value, Find(Of NumericUpDown)(dlg, "nud_StartTempSP1").Value})
+                Dim sp0 As NumericUpDown = Find(Of NumericUpDown)(dlg, "nud_StartTempSP1")
                 ' Typed, as a user does.
-                dlg.nud_StartTime.Text = "3"
-                Find(Of CheckBox)(dlg, "chk_Use2").Checked = True
-                Find(Of NumericUpDown)(dlg, "nud_StartTempSP2").Text = "20"
-                Find(Of NumericUpDown)(dlg, "nud_EndTempSP2").Text = "60"
+                Dim type = Sub(time As String, row As Integer, start As String, [end] As String)
+                               dlg.nud_StartTime.Text = time
+                               Find(Of CheckBox)(dlg, "chk_Use" & row).Checked = True
+                               Find(Of NumericUpDown)(dlg, "nud_StartTempSP" & row).Text = start
+                               Find(Of NumericUpDown)(dlg, "nud_EndTempSP" & row).Text = [end]
+                           End Sub
+                type("5", 1, "80", "30")
+                dlg.cmb_Pattern.SelectedIndex = 1
+                Assert.Equal({"0", "0.0"}, {dlg.nud_StartTime.Text, sp0.Text})
+                Assert.Equal({0D, 0D}, {dlg.nud_StartTime.Value, sp0.Value})
+                type("3", 2, "20", "60")
                 dlg.cmd_Ok.PerformClick()
             End Using
             Dim back As New InitData
