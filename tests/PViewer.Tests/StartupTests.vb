@@ -56,8 +56,7 @@ Public Class StartupTests
     Public Sub DroppedClgFile_OpensAsFileOpenDoes()
         Dim frm As Form1 = LoadedForm1()
         Dim file As String = MakeClg("drop.clg", 3)
-        Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        CallPrivate(frm, "OnDragDrop", drop)
+        Drop(frm, file)
 
         Assert.Equal(file, g_strFullName)
         Assert.Equal(3, frm.DataGridView1.Rows.Count)
