@@ -328,6 +328,8 @@ Partial Public Class Form1
     '検索条件の日付から該当データまでのファイルのロード
     Private Function seach_Data_Reload(ByRef serchDate As String) As Boolean
         Dim retResult As Boolean = False
+        ' CSVログは全レコードをリストに読込済みのため、その先に読むレコードはない
+        If String.Compare(Path.GetExtension(g_strFullName), G_sCSV_Log, True) = 0 Then Return False
         Try
 
             'ファイルからデータを読み込み
@@ -437,6 +439,8 @@ Partial Public Class Form1
         ' raises every grid scroll as HorizontalScroll with a pixel value in e.NewValue. A horizontal
         ' scroll finds the row unchanged and is passed over, as a search's jumps to other columns are.
         Static iLastTopRow As Integer
+        ' CSVログは全レコードをリストに読込済みのため、読み直すブロックはない
+        If String.Compare(Path.GetExtension(g_strFullName), G_sCSV_Log, True) = 0 Then Exit Sub
         Dim iTopRow As Integer = DataGridView1.VerticalScrollingOffset \ DataGridView1.RowTemplate.Height
         If iTopRow = iLastTopRow Then Exit Sub
         iLastTopRow = iTopRow

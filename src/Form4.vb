@@ -159,6 +159,7 @@ Public Class Form4
         Dim strLogState As String
         Dim strSourceDataCodePage As String = "shift-jis"
         Dim strMemo As String = ""          'メモ
+        Dim arOpenLogMemo As List(Of String) = g_arListMemo    '開いているログのメモ（出力後に戻す）
 
         Dim sProductCodeValue As String
         Dim typeLngLeft As UInteger
@@ -206,6 +207,8 @@ Public Class Form4
             strHeaderFileName = Path.Combine(Path.GetDirectoryName(strInFileName), Path.GetFileName(strInFileName).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
             ' The memo file is the input name with "m" before .clg, e.g. run.clg gives runm.clg.
             ' Without it, strMemo stays empty.
+            ' 開いているログ以外の出力では、そのログのメモだけを使う
+            If String.Compare(strInFileName, g_strFullName, True) <> 0 Then g_arListMemo = New List(Of String)
             If File.Exists(strHeaderFileName) Then
                 fsMemoRead = New StreamReader(strHeaderFileName)
                 ReadCommentFile(fsMemoRead, strMemo)
@@ -669,6 +672,8 @@ Public Class Form4
             Loop While lngFileCount <= 100
         Catch ex As Exception
             MessageBox.Show(ex.Message, "ERROR")
+        Finally
+            g_arListMemo = arOpenLogMemo
         End Try
     End Sub
     ''' <summary>

@@ -52,6 +52,34 @@ Public Class CsvExportTests
     End Sub
 
     <Fact>
+    Public Sub Memos_AnotherLogTakesItsOwnAlone_TheOpenLogKeepsItsUnsavedOnes()
+        Dim frm As Form1 = LoadedForm1()
+        Dim logA As String = MakeClg("exp_memo_a.clg", 10)
+        Dim logB As String = MakeClg("exp_memo_b.clg", 10)
+        IO.File.WriteAllText(MemoFile(logA), "2024/01/01 00:05:00,memo A" & vbLf)
+        IO.File.WriteAllText(MemoFile(logB), "2024/01/01 00:03:00,memo B" & vbLf)
+        DeleteCsv("exp_memo")
+        Drop(frm, logA)
+        frm.SetGridRowComment("2024/01/01 00:07:00", "unsaved")
+        Dim memosOfA As String() = g_arListMemo.ToArray
+        Try
+            Assert.Empty(Run(logB, Nothing))
+            Dim lines() As String = ReadCsv("exp_memo_b.csv")
+            Assert.EndsWith(",memo B", lines(5 + 3))
+            Assert.Equal(1, lines.Count(Function(l) l.Contains("memo")))
+            Assert.Equal(memosOfA, g_arListMemo)
+
+            Assert.Empty(Run(logA, Nothing))
+            lines = ReadCsv("exp_memo_a.csv")
+            Assert.EndsWith(",memo A", lines(5 + 5))
+            Assert.EndsWith(",unsaved", lines(5 + 7))
+        Finally
+            frm.TSM_FILE_Memo_Save.PerformClick()
+        End Try
+        Assert.DoesNotContain("memo B", File.ReadAllText(MemoFile(logA)))
+    End Sub
+
+    <Fact>
     Public Sub Split30000_PartsRepeatTheHeaderAndKeepTheLastRecord()
         Dim log As String = MakeClg("exp_split.clg", 30001)
         DeleteCsv("exp_split")

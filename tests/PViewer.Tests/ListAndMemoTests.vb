@@ -143,6 +143,31 @@ Public Class ListAndMemoTests
     End Sub
 
     <Fact>
+    Public Sub CsvLog_ScrolledToItsEndAndSearchedPastIt_KeepsItsOwnRows()
+        Dim frm As Form1 = LoadedForm1()
+        Dim last As New Date(2024, 1, 4, 11, 19, 0)
+        ' A .clg opened first leaves its record and item counts set.
+        CallPrivate(frm, "OpenLogFile", MakeClg("before_csv.clg", 5000))
+        Dim csv As String = Path.Combine(TestDir, "long.csv")
+        IO.File.WriteAllLines(csv, {"Date,PV,SV,3,4,HPV,HSV,7,State"}.Concat(Enumerable.Range(0, 5000).Select( _
+            Function(k) New Date(2024, 1, 1).AddMinutes(k).ToString("yyyy/MM/dd HH:mm:ss") & ",23.5,25.0,0,0,50.0,55.0,0,")))
+        Dim grid As DataGridView = frm.DataGridView1
+        Assert.Empty(Boxes(Sub()
+                               CallPrivate(frm, "OpenLogFile", csv)
+                               grid.CurrentCell = grid.Rows(100).Cells(3)
+                               grid.CurrentCell = grid.Rows(4999).Cells(3)
+                               Pump(Function() Not frm.ReloadTimer.Enabled)
+                               frm.dtp_SearchDate_D.Value = last.Date
+                               frm.dtp_SearchDate_T.Value = last.AddHours(1)
+                               frm.cmd_Search_L.PerformClick()
+                           End Sub))
+        Assert.Equal(5000, g_dTb1.Rows.Count)
+        Assert.Equal({New Date(2024, 1, 1), last}, {g_dTb1.Rows(0)(3), g_dTb1.Rows(4999)(3)})
+        Assert.Equal(last, RowTime(frm))
+        Assert.False(P_Viewer.My.MyProject.Forms.Form2.Visible)
+    End Sub
+
+    <Fact>
     Public Sub AlarmButtons_StepBetweenAlarmRows_AndStayAtTheFirst()
         Dim frm As Form1 = LoadedForm1()
         CallPrivate(frm, "OpenLogFile", MakeClg("alarm.clg", 6, 60, Function(k) If(k Mod 3 = 1, AlarmState, &H80000003)))
