@@ -267,9 +267,9 @@ Partial Public Class Form1
                 Else
                     'マスターファイルから記述子を設定する
                     If Not (g_cInitData.p_ProductCodeInfo Is Nothing) Then
-                        ' productCode / 256 is compared, as a hex number, with lngType, and the
+                        ' productCode \ 256 is compared, as a hex number, with lngType, and the
                         ' low byte (supNo) is then checked against userNum.
-                        Dim chkNo As String = fmtS & Hex(productCode / 256)
+                        Dim chkNo As String = fmtS & Hex(productCode \ 256)
                         Dim supNo As UInt32 = (productCode And &HFFUI)
                         For i = 0 To g_cInitData.p_ProductCodeInfo.Length - 1
                             'マスターファイルの記述子と取得した機種コードが一致した場合
