@@ -430,6 +430,8 @@ Partial Public Class Form1
                                         i_GraphAry(0) = wrkPoint
                                         i_Cnt = 1
                                     ElseIf i_Cnt = 1000 Then
+                                        Dim wrkPoint As Point
+                                        wrkPoint = i_GraphAry(i_Cnt - 1)
                                         If i_Cnt <= 1 Then
                                             i_Cnt = 2
                                         End If
@@ -439,7 +441,8 @@ Partial Public Class Form1
                                         '    時間の配列クリア
                                         Array.Clear(i_GraphAry, 0, i_GraphAry.Length)
                                         ReDim i_GraphAry(1000)
-                                        i_Cnt = 0
+                                        i_GraphAry(0) = wrkPoint
+                                        i_Cnt = 1
                                     End If
 
                                 Next
@@ -611,6 +614,8 @@ Partial Public Class Form1
                         Dim fsz As SizeF = grv.MeasureString(g_cListName.GetListNameGL(i), fnt, 749, ff)
                         grv.DrawLine(fpCur, _
                             posX + fsz.Width, posY + 7, posX + fsz.Width + 35, posY + 7)
+                        ff.Dispose()
+                        fbColor.Dispose()
 
                         q += 1
                         ' Five legend entries per row, 140 px apart (85 + 35 + 20), with rows 12
@@ -791,12 +796,19 @@ Partial Public Class Form1
             i_DataY(1).Y = yy2
 
             grv.DrawLines(Pens.Black, i_DataY)
+            grv.Dispose()
+            grs.Dispose()
+            fnt.Dispose()
+            fpGird.Dispose()
+            fpCur.Dispose()
 
             pic_Graph.Visible = True
             pic_State.Visible = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "ERROR")
+            pic_Graph.Visible = True
+            pic_State.Visible = True
         End Try
 
         ' Placed outside Try, so the default cursor returns after an error too.
