@@ -257,6 +257,7 @@ Partial Public Class Form1
 
             'マウス左ボタンが押されていない場合は、何もしない
             If e.Button <> Windows.Forms.MouseButtons.Left Then
+                g.Dispose()
                 Exit Sub
             End If
 
@@ -284,6 +285,7 @@ Partial Public Class Form1
 
             If (e.X < intGraEqpLeft) Or (e.X > intGraEqpRight) Or _
                 (e.Y < intGraEqpTop) Or (e.Y > intGraEqpBottom) Then
+                g.Dispose()
                 Exit Sub
             End If
 
@@ -338,6 +340,7 @@ Partial Public Class Form1
 
             Dim g As Graphics = AutoGraphics(pic_Graph)
             g.Clear(Color.Transparent)
+            g.Dispose()
 
             pic_Graph.Refresh()
 
