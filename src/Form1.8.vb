@@ -232,6 +232,8 @@ Partial Public Class Form1
             ' g_iPrintPage was already incremented, so the first page shows 1. The number sits
             ' halfway between the bottom margin and the page edge.
             e.Graphics.DrawString(g_iPrintPage, objFont, Brushes.Black, (left + right) \ 2, (e.PageBounds.Height + bottom) \ 2 - 16)
+            objFont.Dispose()
+            pBlack.Dispose()
 
         Catch ex As Exception
             ' If the error comes before HasMorePages is set, the job ends with this page.
@@ -313,6 +315,8 @@ Partial Public Class Form1
                 Loop
 
                 dtvData.Dispose()
+                penWriteLine.Dispose()
+                objFont.Dispose()
 
             End If
 
