@@ -299,7 +299,7 @@ Partial Public Class Form1
                     bMacCheck = True
                 End If
 
-            ElseIf Regex.IsMatch(Me.DataGridView1.Rows(i).Cells(intCol).Value.ToString, "^" & strSearch) Then
+            ElseIf Regex.IsMatch(Me.DataGridView1.Rows(i).Cells(intCol).Value.ToString, "^" & Regex.Escape(strSearch)) Then
                 ' 文字検索は前方一致
                 bMacCheck = True
             End If
@@ -330,7 +330,7 @@ Partial Public Class Form1
             If intCol = 3 Then
                 ' 時刻検索の場合、データ未取得であればデータを取得して検索する
                 If seach_Data_Reload(strSearch) Then
-                    SearchGridRowList(strSearch, 3, 0, 0)
+                    SearchGridRowList = SearchGridRowList(strSearch, 3, 0, 0)
                 End If
             ElseIf intCol = 30 Then
                 ' メモ検索の場合、リストの前か後を検索する
@@ -367,7 +367,7 @@ Partial Public Class Form1
                     Else
                         SearchTime = alMemoSort(alMemoSort.Count - 1).ToString
                     End If
-                    SearchGridRowList(SearchTime, 3, 0, 0)
+                    SearchGridRowList = SearchGridRowList(SearchTime, 3, 0, 0)
                 End If
             End If
         End If
