@@ -397,8 +397,9 @@ Public Class Form3
 
         'TextBox（LineName1 ～10）にデータ設定する
         For i = 0 To 9
-            ' This runs after the item handler has filled the box. It replaces that text with the
-            ' name stored for the saved item idx(i), and idx(i) is 0 for lines with no saved item.
+            ' This runs after the item handler has filled the box. It sets the box again from the
+            ' name stored for the item now selected in the line's combo.
+            idx(i) = g_cResxMng.iGetGL(cmb_Items(i).Text)
             tbx_ListNames(i).Text = g_cListName.LineName(idx(i))
             ' Passing the Text property ByRef makes Visual Basic write any default name back into
             ' the TextBox when the call returns.
@@ -526,6 +527,7 @@ Public Class Form3
         ' once.
         objPic.Refresh()
         g.Dispose()
+        p.Dispose()
 
 
     End Sub
@@ -1145,6 +1147,9 @@ Public Class Form3
         ' 初期表示時は、凡例名称がない場合は、ディフォルト名をセット
         NullToDefName(w_Idx, tbx_ListNames(i).Text)
         p_intStyle(i) = g_cListName.LineStyle(w_Idx)
+        If p_intStyle(i) > 4 Or p_intStyle(i) < 0 Then
+            p_intStyle(i) = 0
+        End If
         ' If the index changes, setting it raises the style combo's own handler. If it does not
         ' change, nothing is raised, so MakeLine is still called below to show the new colour.
         cmb_Styles(i).SelectedIndex = p_intStyle(i)
