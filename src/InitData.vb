@@ -132,8 +132,8 @@ Public Class InitData
                 ' "A", userNum "12" and strType "".
                 mystart = sr.ToString.Split(","c)
                 p_ProductCodeInfo(n - 1).lngType = IIf(0 < mystart.Length, mystart(0), "-1")
-                p_ProductCodeInfo(n - 1).userNum = IIf(1 < mystart.Length, mystart(1), "")
-                p_ProductCodeInfo(n - 1).strType = IIf(2 < mystart.Length, mystart(2), "")
+                p_ProductCodeInfo(n - 1).userNum = If(1 < mystart.Length, mystart(1), "")
+                p_ProductCodeInfo(n - 1).strType = If(2 < mystart.Length, mystart(2), "")
                 n = n + 1
             End If
         Loop Until sr.ToString = "ERROR"
