@@ -42,6 +42,8 @@ Public Class clsResxMng
         ' still works after UnitChghPa.
         hCOL(rm.getString("COL19h")) = DataCol.PSV
         hCOL(rm.getString("COL20h")) = DataCol.PPV
+        hCOL(rm.getString("COL19k")) = DataCol.PSV
+        hCOL(rm.getString("COL20k")) = DataCol.PPV
         hCOL(rm.getString("COL23")) = DataCol.HPV1
         hCOL(rm.getString("COL24")) = DataCol.HPV2
         hCOL(rm.getString("COL25")) = DataCol.HPV3
