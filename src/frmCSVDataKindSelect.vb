@@ -318,6 +318,7 @@ Public Class frmCSVDataKindSelect
         ' Par holds one slot per unknown series, so CheckCnt must equal the number of True entries
         ' among the first ItemCnt of CheckHeadList. Otherwise Par(k) runs past its end.
         Dim Par(UNKnownCnt - 1) As Integer
+        Dim ParRow(UNKnownCnt - 1) As Integer
         k = 0
         For i = 0 To ItemCnt - 1
             If CheckHeadList(i) = False Then
@@ -330,6 +331,7 @@ Public Class frmCSVDataKindSelect
                 End If
 
                 Par(k) = CInt(cbx_DataKinds(i).SelectedIndex)
+                ParRow(k) = i
 
                 k = k + 1
             End If
@@ -342,7 +344,7 @@ Public Class frmCSVDataKindSelect
                 If i <> j Then
                     If Par(i) = Par(j) Then
                         MessageBox.Show(MsgStrAdjustment("データ種別が重複しています。"), rm.getString("TAITL"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                        cbx_DataKinds(i).Focus()
+                        cbx_DataKinds(ParRow(i)).Focus()
                         Exit Function
                     End If
                 End If
