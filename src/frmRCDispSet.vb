@@ -223,8 +223,11 @@ Public Class frmRCDispSet
         Dim i As Integer
 
         SetNumeric(nud_StartTime, m_InitData.RCStartTime(PtnIdx + 1))
-        ' A stored DataKind that is not below the item count falls back to the first item.
-        If cmb_DataKind.Items.Count > m_InitData.DataKind(PtnIdx + 1) Then
+        ' Stored code 11 is shown as the second item. Any other stored DataKind that is not below
+        ' the item count falls back to the first item.
+        If m_InitData.DataKind(PtnIdx + 1) = 11 AndAlso cmb_DataKind.Items.Count > 1 Then
+            cmb_DataKind.SelectedIndex = 1
+        ElseIf cmb_DataKind.Items.Count > m_InitData.DataKind(PtnIdx + 1) Then
             cmb_DataKind.SelectedIndex = m_InitData.DataKind(PtnIdx + 1)
         Else
             cmb_DataKind.SelectedIndex = 0
