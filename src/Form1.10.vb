@@ -439,6 +439,9 @@ Partial Public Class Form1
                 iNum += 1
             End If
         Next intCnt
+        pen.Dispose()
+        format.Dispose()
+        fon.Dispose()
     End Sub
 
     Private Sub TSM_Init_RC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSM_Init_RC.Click

@@ -396,6 +396,7 @@ Partial Public Class Form1
 
         ' Moves the caller's top down by c_BaseLineSkip + 2, for example 16 + 2 = 18.
         top = lngVertical
+        objFont.Dispose()
 
     End Sub
 

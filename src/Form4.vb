@@ -264,7 +264,7 @@ Public Class Form4
                     loginPossible = True
                 ElseIf g_cInitData.p_ProductCodeInfo IsNot Nothing Then
                     ' SoftIDを製品名に変換
-                    sProductCodeValue = "&H" & Hex(lngSoftID / 256)
+                    sProductCodeValue = "&H" & Hex(lngSoftID \ 256)
                     typeLngLeft = CType((lngSoftID And 255), UInteger)
                     For ii = 0 To g_cInitData.p_ProductCodeInfo.Length - 1
                         If CULng(sProductCodeValue) = CULng("&H" & g_cInitData.p_ProductCodeInfo(ii).lngType) Then
