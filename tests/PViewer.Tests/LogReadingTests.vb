@@ -43,6 +43,30 @@ Public Class LogReadingTests
     End Sub
 
     <Fact>
+    Public Sub OpenedLog_TakesItsModelNameFromTheMasterFile_WhoseEntriesMayLackFields()
+        Dim frm As Form1 = LoadedForm1()
+        If frm.cmd_List.Enabled Then frm.cmd_List.PerformClick()
+        ResetIni()
+        File.WriteAllText(Path.Combine(Application.StartupPath, "INIT", "P-Viewer_ProductCodeInfo.INI"), _
+                          "[ProductCodeInfo]" & vbLf & "1=ABCD,200,TypeX" & vbLf & "2=ABCE,5" & vbLf)
+        Dim saved As InitData = g_cInitData
+        Try
+            g_cInitData = New InitData
+            Dim file As String = MakeClg("model.clg", 3)
+            ' Product code &H00ABCDC8: model ABCD and user number 200 (a low byte of 128 or more).
+            Using log As New FileStream(file, FileMode.Open)
+                log.Position = 32
+                log.Write(BitConverter.GetBytes(&HABCDC8), 0, 4)
+            End Using
+            CallPrivate(frm, "OpenLogFile", file)
+            Assert.Equal("TypeXJ", frm.txt_Type.Text)
+        Finally
+            g_cInitData = saved
+            ResetIni()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PresUnitSelect_FirstKnownUnitWins()
         Dim frm As New Form1
         PaType = Nothing

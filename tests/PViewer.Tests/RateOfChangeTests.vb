@@ -147,6 +147,8 @@ Public Class RateOfChangeTests
         Dim saved As InitData = g_cInitData
         g_cInitData = New InitData
         ListOf(StepLog())
+        ' A second R/C item, as a log with a wall temperature PV (descriptor 1, 2, 9, 0) adds it.
+        g_cInitData.setRCDisp(DataCol.WPV)
         Try
             Using dlg As New frmRCDispSet
                 dlg.Show()
@@ -159,14 +161,20 @@ Public Class RateOfChangeTests
                                Find(Of NumericUpDown)(dlg, "nud_EndTempSP" & row).Text = [end]
                            End Sub
                 type("5", 1, "80", "30")
+                dlg.cmb_DataKind.SelectedIndex = 1
                 dlg.cmb_Pattern.SelectedIndex = 1
                 Assert.Equal({"0", "0.0"}, {dlg.nud_StartTime.Text, sp0.Text})
                 Assert.Equal({0D, 0D}, {dlg.nud_StartTime.Value, sp0.Value})
+                Assert.Equal(0, dlg.cmb_DataKind.SelectedIndex)
+                dlg.cmb_Pattern.SelectedIndex = 0
+                Assert.Equal(1, dlg.cmb_DataKind.SelectedIndex)
+                dlg.cmb_Pattern.SelectedIndex = 1
                 type("3", 2, "20", "60")
                 dlg.cmd_Ok.PerformClick()
             End Using
             Dim back As New InitData
             Assert.Equal({5, 3}, {back.RCStartTime(1), back.RCStartTime(2)})
+            Assert.Equal({11, 0}, {back.DataKind(1), back.DataKind(2)})
             Assert.Equal({80.0F, 30.0F}, {back.StartTempSP(1, 0), back.EndTempSP(1, 0)})
             Assert.Equal({0.0F, 0.0F, 20.0F, 60.0F}, {back.StartTempSP(2, 0), back.EndTempSP(2, 0), back.StartTempSP(2, 1), back.EndTempSP(2, 1)})
         Finally
