@@ -22,7 +22,7 @@ Partial Public Class Form1
         Dim i_DataY() As Point
         Dim i_GraphAry(1000) As Point
         Dim i_Cnt As Integer
-        Dim xx As Single, yy As Single, dx As Single, dy As Single
+        Dim grTop As Single, grBottom As Single, grLeft As Single, grRight As Single
         Dim grw As Single, grh As Single
         Dim xx1 As Single, xx2 As Single, yy1 As Single, yy2 As Single
         Dim posX As Single, posY As Single
@@ -47,10 +47,10 @@ Partial Public Class Form1
 
             fpGird.DashStyle = Drawing2D.DashStyle.Dash
 
-            Call getGraphViewAreaValue(xx, yy, dx, dy, grw, grh)
+            Call getGraphViewAreaValue(grTop, grBottom, grLeft, grRight, grw, grh)
 
             '---コントロールの表示変更
-            GrB_State.Width = CInt(grw + dx + 10)
+            GrB_State.Width = CInt(grw + grLeft + 10)
             CHK_Exp.Left = GrB_State.Right + 5
             cmd_Undo.Left = GrB_State.Right + 5
             cmd_LeftP.Left = GrB_State.Right + 3
@@ -60,12 +60,12 @@ Partial Public Class Form1
             GrB_NowData.Width = pic_Graph.Width
             GrB_Init.Width = pic_Graph.Width
 
-            ' Plot edges: x runs from dx to dx + grw and y from xx to xx + grh, as returned by
-            ' getGraphViewAreaValue.
-            xx1 = dx
-            xx2 = dx + grw
-            yy1 = xx
-            yy2 = xx + grh
+            ' Plot edges: x runs from grLeft to grLeft + grw and y from grTop to grTop + grh, as
+            ' returned by getGraphViewAreaValue.
+            xx1 = grLeft
+            xx2 = grLeft + grw
+            yy1 = grTop
+            yy2 = grTop + grh
 
             i_Cnt = 0
 

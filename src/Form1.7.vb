@@ -195,16 +195,16 @@ Partial Public Class Form1
     Private Function GetNowData(ByRef X As Single) As Date
 
         Try
-            Dim x1 As Single
-            Dim x2 As Single
-            Dim x3 As Single
-            Dim x4 As Single
-            Dim y1 As Single
-            Dim y2 As Single
-            Call getGraphViewAreaValue(x1, x2, x3, x4, y2, y1)
+            Dim fTop As Single
+            Dim fBottom As Single
+            Dim fLeft As Single
+            Dim fRight As Single
+            Dim fHeight As Single
+            Dim fWidth As Single
+            Call getGraphViewAreaValue(fTop, fBottom, fLeft, fRight, fWidth, fHeight)
             Dim dDate As Date
             'GetNowData()と同様の処理
-            dDate = g_dGraFrom.AddHours((X - x3) / y2 * g_dGraHour)
+            dDate = g_dGraFrom.AddHours((X - fLeft) / fWidth * g_dGraHour)
 
             ' dDate is a Date, so this call resolves to the Date overload rather than recursing.
             GetNowData = GetNowData(dDate)
@@ -215,7 +215,7 @@ Partial Public Class Form1
             ' DateDiff counts whole seconds, so the pixel is rebuilt from a whole-second offset.
             ' For example, 12 hours is 43200 s, giving 43200 / 3600 / 24 * 720 + 50 = 410.
             dblTempH = DateDiff(DateInterval.Second, g_dGraFrom, dDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) / 60 / 60
-            dHour = dblTempH / g_dGraHour * y2 + x3
+            dHour = dblTempH / g_dGraHour * fWidth + fLeft
             X = CSng(dHour)
 
         Catch ex As Exception

@@ -440,34 +440,34 @@ Partial Public Class Form1
 
 #Region "CSたログの時刻をデータにセット"
     Public Sub SetDataLabel(ByVal strSearchDate As String)
-        Dim fStartX As Single
-        Dim fEndX As Single
-        Dim fStartY As Single
-        Dim fEndY As Single
-        Dim fWidthX As Single
-        Dim fWidthY As Single
-        getGraphViewAreaValue(fStartX, fEndX, fStartY, fEndY, fWidthX, fWidthY)
+        Dim fTop As Single
+        Dim fBottom As Single
+        Dim fLeft As Single
+        Dim fRight As Single
+        Dim fWidth As Single
+        Dim fHeight As Single
+        getGraphViewAreaValue(fTop, fBottom, fLeft, fRight, fWidth, fHeight)
 
         Dim lDiffToNow As Long
 
         lDiffToNow = DateDiff(DateInterval.Second, CDate(DateSerial(2007, 1, 1)), g_dGraFrom)
         ' Pixel offset of strSearchDate from the graph start: seconds since g_dGraFrom divided by
-        ' seconds per pixel (g_dGraHour * 3600 / fWidthX). With 1 hour over 720 px that is 5 s per
+        ' seconds per pixel (g_dGraHour * 3600 / fWidth). With 1 hour over 720 px that is 5 s per
         ' pixel, so a time 600 s after g_dGraFrom lands at point 120. The result is rounded into
         ' an Integer.
-        Dim iNewCPoint As Integer = (DateDiff(DateInterval.Second, CDate(DateSerial(2007, 1, 1)), DateTime.Parse(strSearchDate)) - lDiffToNow) / (g_dGraHour * (3600 / fWidthX))
+        Dim iNewCPoint As Integer = (DateDiff(DateInterval.Second, CDate(DateSerial(2007, 1, 1)), DateTime.Parse(strSearchDate)) - lDiffToNow) / (g_dGraHour * (3600 / fWidth))
         Dim bStartChk As Boolean = False
         Dim dwButtonReturn As Windows.Forms.DialogResult
         Dim iNewCPlus As Integer
         Dim dNewStartDate As Date
-        If iNewCPoint > fWidthX OrElse iNewCPoint < 0 Then
+        If iNewCPoint > fWidth OrElse iNewCPoint < 0 Then
             ' When the point is off screen, the start moves by a whole number of half widths. With
             ' width 720 and point 900: (900-360)/360 = 1.5, rounded to 2, so the start moves 1
             ' hour later and the point becomes 900-720 = 180. A point of -100 gives -1.28, rounded
             ' to -1, so the start moves half a window back and the point becomes 260.
-            iNewCPlus = (iNewCPoint - (fWidthX / 2)) / (fWidthX / 2)
+            iNewCPlus = (iNewCPoint - (fWidth / 2)) / (fWidth / 2)
             dNewStartDate = g_dGraFrom.AddHours(g_dGraHour * 0.5 * iNewCPlus)
-            iNewCPoint = iNewCPoint - ((fWidthX / 2) * iNewCPlus)
+            iNewCPoint = iNewCPoint - ((fWidth / 2) * iNewCPlus)
             bStartChk = True
         End If
         If bStartChk Then
@@ -488,7 +488,7 @@ Partial Public Class Form1
         ' g_dGraFrom changes only after the confirmation above, so Cancel leaves the graph window
         ' untouched.
         If bStartChk Then g_dGraFrom = dNewStartDate
-        g_pGraNow.X = iNewCPoint + fStartY
+        g_pGraNow.X = iNewCPoint + fLeft
         g_pGraNow.Y = 0
         ' The start pickers are clamped to the loaded range. A graph start outside it shows the
         ' nearest end of the range instead.
