@@ -466,7 +466,7 @@ Partial Public Class Form1
                 '拡張子制限追加開始↓（2010.10.07）
                 If fsize >= 130 AndAlso
                     String.Compare(IO.Path.GetExtension(g_strFullName), ".HTR", True) <> 0 AndAlso
-                    String.Compare(IO.Path.GetExtension(g_strFullName), ".CSV", True) <> 0 Then
+                    String.Compare(IO.Path.GetExtension(g_strFullName), G_sCSV_Log, True) <> 0 Then
 
                     ' Needs the file to be at least 130 bytes and not .HTR or .CSV. The values are
                     ' read as Int32 at byte offsets 36 and 40.
@@ -482,7 +482,7 @@ Partial Public Class Form1
                     .txt_Chb_Name.Text = ""
                     .Cmd_Run.Enabled = False
                     .txt_File_Name.Text = ""
-                ElseIf String.Compare(IO.Path.GetExtension(g_strFullName), ".CSV", True) = 0 Then
+                ElseIf String.Compare(IO.Path.GetExtension(g_strFullName), G_sCSV_Log, True) = 0 Then
                     .txt_Chb_Name.Text = ""
                     .Cmd_Run.Enabled = False
                     .txt_File_Name.Text = ""

@@ -678,10 +678,8 @@ Module Module1
 #End Region
 
 #Region "グラフ機能"
-    '2010.04.26 Issue873 修正 START-87
     Public g_iPrintPage As Integer
     Public g_iPrintLine As Integer
-    ' END-87
 
     '余白（秒）(過不足無く印刷するため)
     Public Const g_intMarginSec As Integer = 14
