@@ -1147,9 +1147,6 @@ Public Class Form3
         ' 初期表示時は、凡例名称がない場合は、ディフォルト名をセット
         NullToDefName(w_Idx, tbx_ListNames(i).Text)
         p_intStyle(i) = g_cListName.LineStyle(w_Idx)
-        If p_intStyle(i) > 4 Or p_intStyle(i) < 0 Then
-            p_intStyle(i) = 0
-        End If
         ' If the index changes, setting it raises the style combo's own handler. If it does not
         ' change, nothing is raised, so MakeLine is still called below to show the new colour.
         cmb_Styles(i).SelectedIndex = p_intStyle(i)
