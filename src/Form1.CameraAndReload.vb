@@ -226,7 +226,8 @@ Partial Public Class Form1
             Dim recPointer As Long = 512
             Dim Counter As Integer = 0
 
-            For i = 0 To CInt(dataRecCount - 1)
+            ' With thinning, one pass per dataIncriment records, so no read runs past the window end.
+            For i = 0 To CInt((dataRecCount - 1) \ dataIncriment)
 
                 If dataRecCount <= (maxGraphPoint - minGraphPoint) Then
                     ' Reading steps forward from the earliest in-window record by whole records

@@ -43,7 +43,7 @@ Partial Public Class Form1
             If wDv.Count < 1 Then
                 txt_Memo.Enabled = False
             Else
-                Dim idx2 As Integer = 0
+                Dim idx2 As Integer = -1
                 ' The match window in seconds is one 720th of the visible span plus one second.
                 ' For example, 24 hours gives 86400 / 720 + 1 = 121 seconds.
                 Dim vDiff As Object = g_dGraHour * 3600 / 720 + 1
@@ -62,7 +62,7 @@ Partial Public Class Form1
                         dtKenmei = (CType(wDv.Item(idx).Item(3), Date))
                     End If
                 Next
-                ' If no row falls inside the window, idx2 stays 0 and the input date is returned
+                ' If no row falls inside the window, idx2 stays -1 and the input date is returned
                 ' unchanged.
                 GetNowData = dtKenmei
 
@@ -74,10 +74,11 @@ Partial Public Class Form1
                 Else
                     txt_Memo.Enabled = True
                 End If
-                ' Column 30 holds the memo and column 4 holds the state.
-                txt_Memo.Text = wDv.Item(idx2).Item(30).ToString
+                ' Column 30 holds the memo and column 4 holds the state. With no row in the window
+                ' they stay empty, as do the values below.
+                If idx2 >= 0 Then txt_Memo.Text = wDv.Item(idx2).Item(30).ToString
 
-                lab_State.Text = wDv.Item(idx2).Item(4).ToString '状態
+                If idx2 >= 0 Then lab_State.Text = wDv.Item(idx2).Item(4).ToString '状態
 
                 '２マルチライン目から
                 For idx = 5 To 28
@@ -86,9 +87,9 @@ Partial Public Class Form1
                     If g_bColFlg(idx) AndAlso g_iDspLine(idx) >= 0 AndAlso g_cInitData.Disp(g_iDspLine(idx)) = True Then
                         MsIdx = MsIdx + 1
                         '値の編集
-                        If IsDBNull(wDv.Item(0).Item(idx)) Then
+                        If idx2 < 0 OrElse IsDBNull(wDv.Item(idx2).Item(idx)) Then
                             strMess = ""
-                        ElseIf wDv.Item(0).Item(idx) = "" Then
+                        ElseIf wDv.Item(idx2).Item(idx) = "" Then
                             strMess = ""
                         Else
                             Select Case idx

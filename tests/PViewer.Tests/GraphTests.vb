@@ -92,7 +92,31 @@ Public Class GraphTests
                                      CallPrivate(frm, "pic_State_MouseUp", frm.pic_State, New MouseEventArgs(MouseButtons.Left, 1, XOf(T0.AddMinutes(45)) - 50, 10, 0))
                                      Assert.Equal("2024/01/01 00:45:00", frm.lab_DateTime.Text)
                                      Assert.Equal(rm.GetString("STAT_STOP"), frm.lab_State.Text)
+
+                                     ' More than the match window (16 s in 3 hours) from any record: no row's state or values.
+                                     ClickGraph(frm, "pic_Graph_MouseUp", XOf(T0.AddSeconds(1830)), 100)
+                                     Assert.StartsWith("2024/01/01 00:30:", frm.lab_DateTime.Text)
+                                     Assert.Equal({"", ""}, {frm.lab_State.Text, frm.lab_Mlti1.Text})
                                  End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub ThinnedGraph_ReadsOnlyTheRecordsOfItsSpan()
+        Dim frm As Form1 = LoadedForm1()
+        ' 3000 records a minute apart: 1441 lie in a 24-hour span, so every second one is read.
+        CallPrivate(frm, "OpenLogFile", MakeClg("graph_long.clg", 3000))
+        frm.cmd_Graph.PerformClick()
+        Try
+            frm.cmb_Graph_Days.SelectedIndex = 4
+            frm.dtp_SetStartTime_T.Value = T0
+            frm.cmd_Init.PerformClick()
+            Dim times As List(Of Date) = g_dTb2.Rows.Cast(Of DataRow).Select(Function(r) CDate(r(3))).ToList
+            Assert.Equal(721, times.Count)
+            Assert.Equal(T0, times.Min)
+            Assert.Equal(T0.AddDays(1), times.Max)
+        Finally
+            frm.cmd_List.PerformClick()
+        End Try
     End Sub
 
     <Fact>
