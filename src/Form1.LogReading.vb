@@ -79,7 +79,7 @@ Partial Public Class Form1
             ' コメントファイル読込み XXXXm.clg
             ' Only the file name is lowercased: the folder is kept as given, as file systems that tell
             ' case apart need it.
-            Dim coFName As String = Path.Combine(Path.GetDirectoryName(g_strFullName), Path.GetFileName(g_strFullName).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
+            Dim coFName As String = Path.Combine(Path.GetDirectoryName(g_strFullName), Path.GetFileNameWithoutExtension(g_strFullName).ToLower & "m" & Path.GetExtension(g_strFullName).ToLower)
             If System.IO.File.Exists(coFName) Then
                 sr = New StreamReader(coFName)
                 ReadCommentFile(sr, txt_FileMemo.Text)

@@ -53,9 +53,9 @@ Partial Public Class Form1
             For i = 0 To dvData.Count - 1
                 strMemoFileName_bak = strMemoFileName
                 ' Column 31 holds the log file path. The memo file sits next to it with "m" before
-                ' the extension, e.g. "a001.clg" becomes "a001m.clg". Only the file name is lowercased
-                ' first; the folder is kept as given.
-                strMemoFileName = IO.Path.Combine(IO.Path.GetDirectoryName(dvData(i).Item(31)), IO.Path.GetFileName(dvData(i).Item(31)).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
+                ' the extension, e.g. "a001.clg" becomes "a001m.clg", so it never names the log
+                ' itself. Only the file name is lowercased first; the folder is kept as given.
+                strMemoFileName = IO.Path.Combine(IO.Path.GetDirectoryName(dvData(i).Item(31)), IO.Path.GetFileNameWithoutExtension(dvData(i).Item(31)).ToLower & "m" & IO.Path.GetExtension(dvData(i).Item(31)).ToLower)
 
                 '一致するか確認
                 If strMemoFileName_bak = strMemoFileName Then

@@ -42,6 +42,12 @@ Public Class Form4
                 .Read(byData, 0, CInt(lngFileLen))
                 .Close()
             End With
+            ' A file shorter than 44 bytes holds no chamber name. It is refused as the conversion
+            ' refuses an empty file.
+            If lngFileLen < 44 Then
+                MessageBox.Show(MsgStrAdjustment(CStr(rm.GetString("FILE_LENGTH_ERR"))), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
             ' The chamber name comes from two Int32 values at offsets 36 and 40, e.g. 12 and 345
             ' give "0012000345".
             lngAvrNo = BitConverter.ToInt32(byData, 36)
@@ -62,9 +68,10 @@ Public Class Form4
         strFilename = Path.GetFileName(Me.txt_File_Name.Text)
         strDirectoryname = Path.GetDirectoryName(txt_File_Name.Text)
         astrOutFilename = strFilename.Split("_"c)
-        ' Only the file name is lowercased before .clg becomes .csv. For example, Log_A.CLG gives
-        ' log_a.csv, or log_a_1.csv when splitting.
-        s = strDirectoryname & "\" & strFilename.ToLower.Replace(".clg".ToLower, ".csv")
+        ' Only the file name is lowercased before its extension becomes .csv, so a log picked
+        ' through All Files is not overwritten. For example, Log_A.CLG gives log_a.csv, or
+        ' log_a_1.csv when splitting.
+        s = strDirectoryname & "\" & Path.ChangeExtension(strFilename.ToLower, ".csv")
         If Me.RadioButton1.Checked Then
             strOutFileName = s
         Else
@@ -122,7 +129,7 @@ Public Class Form4
         Dim StartTime As DateTime = DateSerial(2007, 1, 1)        'clgファイル内の通算秒を日時に戻す為の基準日
         Dim bytDataHeader() As Byte
         ' Only the file name is lowercased, as in Cmd_Run, so this names the file that Cmd_Run checked.
-        Dim strOutFileName As String = Path.Combine(Path.GetDirectoryName(strInFileName), Path.GetFileName(strInFileName).ToLower.Replace(".clg".ToLower, ".csv"))
+        Dim strOutFileName As String = Path.Combine(Path.GetDirectoryName(strInFileName), Path.ChangeExtension(Path.GetFileName(strInFileName).ToLower, ".csv"))
         Dim fs As StreamWriter
         Dim fsMemoRead As StreamReader
         Dim strHeaderFileName As String         'ヘッダーファイル名
@@ -204,8 +211,8 @@ Public Class Form4
             '-----------------------------------------------------
             'clgファイル解析用ヘッダーファイル有りならばメモ文取得
             '-----------------------------------------------------
-            strHeaderFileName = Path.Combine(Path.GetDirectoryName(strInFileName), Path.GetFileName(strInFileName).ToLower.Replace(".clg".ToLower, "m" & ".clg".ToLower))
-            ' The memo file is the input name with "m" before .clg, e.g. run.clg gives runm.clg.
+            strHeaderFileName = Path.Combine(Path.GetDirectoryName(strInFileName), Path.GetFileNameWithoutExtension(strInFileName).ToLower & "m" & Path.GetExtension(strInFileName).ToLower)
+            ' The memo file is the input name with "m" before its extension, e.g. run.clg gives runm.clg.
             ' Without it, strMemo stays empty.
             ' 開いているログ以外の出力では、そのログのメモだけを使う
             If String.Compare(strInFileName, g_strFullName, True) <> 0 Then g_arListMemo = New List(Of String)
@@ -226,7 +233,7 @@ Public Class Form4
             intReadPos += 4
             ' The 32-bit word at offset 124 is used only as a bit mask selecting which opu_spec
             ' sub-columns appear.
-            Dim ver As UInt64 = BitConverter.ToInt32(byData, 124)
+            Dim ver As UInt64 = BitConverter.ToUInt32(byData, 124)
             ' There are two layouts. When the stored size equals the file length, offset 132 gives
             ' the record count. Otherwise the file is accepted only if the bytes after DataTop
             ' split into whole records of 8 + 2 * columns bytes.
@@ -527,9 +534,9 @@ Public Class Form4
                             End Select
                         Else            'opu_spec
                             ' Each set bit of ver adds one opu_spec column, named with suffix ii +
-                            ' 1. The data rows use the same mask, so header and rows have to stay
-                            ' aligned.
-                            For ii = 0 To 31
+                            ' 1. The data rows use the same mask on their 16-bit word, so header
+                            ' and rows have to stay aligned.
+                            For ii = 0 To 15
                                 If (CLng(ver) And (1 << ii)) <> 0 Then
                                     strColName &= g_cListName.GetListNameCOL(bytDataHeader(lngCntNo)) & " " & CStr(ii + 1) & strDelim
                                 End If

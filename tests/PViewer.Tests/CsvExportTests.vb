@@ -127,6 +127,57 @@ Public Class CsvExportTests
     End Sub
 
     <Fact>
+    Public Sub LogOfAnotherExtension_IsKept_ItsCsvAndMemoFileAreNamedBesideIt()
+        Dim log As String = MakeClg("exp_other_ext.dat", 2)
+        Dim bytes() As Byte = File.ReadAllBytes(log)
+        DeleteCsv("exp_other_ext")
+        Assert.Empty(Run(log, Nothing, DialogResult.Yes))
+
+        Assert.Equal(bytes, File.ReadAllBytes(log))
+        Dim lines() As String = ReadCsv("exp_other_ext.csv")
+        Assert.Equal(5 + 2, lines.Length)
+        Assert.Equal(rm.GetString("MEMO") & ",", lines(3))
+    End Sub
+
+    ''' <summary>An opu_spec column gives one CSV column for each of the 16 bits of its word that the mask at 124 sets.</summary>
+    <Fact>
+    Public Sub OpuSpecColumns_FollowTheMaskBitsOfTheWord()
+        Dim log As String = MakeClg("exp_opu.clg", 2)
+        Dim buf() As Byte = File.ReadAllBytes(log)
+        BitConverter.GetBytes(&H80000005).CopyTo(buf, 124)
+        buf(168) = 4
+        File.WriteAllBytes(log, buf)
+        DeleteCsv("exp_opu")
+        Assert.Empty(Run(log, Nothing))
+
+        Dim lines() As String = ReadCsv("exp_opu.csv")
+        Dim opu As String = g_cListName.GetListNameCOL(29)
+        Assert.Equal(String.Join(",", g_sColName(3), g_sColName(4), g_cListName.GetListNameCOL(6), opu & " 1", opu & " 3", g_sColName(30)), lines(4))
+        ' The word is 500: bit 0 clear, bit 2 set.
+        Assert.Equal("2024/01/01 00:00:00," & rm.GetString("STAT_RUN") & ",23.5,0,1,", lines(5))
+    End Sub
+
+    <Fact>
+    Public Sub Browse_AFileTooShortForAChamberName_SaysSo()
+        Dim empty As String = Path.Combine(TestDir, "exp_empty.clg")
+        File.WriteAllBytes(empty, New Byte() {})
+        Dim seen As New List(Of String)
+        Using dlg As New Form4
+            dlg.Show()
+            WithDialogs(Sub(f)
+                            If f.Text = rm.GetString("E_CHB_SEL") Then
+                                PickFile(f, empty)
+                            ElseIf Not TypeOf f Is Form2 Then
+                                seen.Add(AllText(f))
+                                f.DialogResult = DialogResult.OK
+                            End If
+                        End Sub, Sub() dlg.cmd_Select.PerformClick())
+        End Using
+        Assert.Single(seen)
+        Assert.Contains(MsgStrAdjustment(rm.GetString("FILE_LENGTH_ERR")), seen(0))
+    End Sub
+
+    <Fact>
     Public Sub Menu_WithACsvLogOpen_OffersNoRun()
         Dim frm As Form1 = LoadedForm1()
         Dim csv As String = Path.Combine(TestDir, "exp_menu.csv")

@@ -238,10 +238,13 @@ Public Class ListAndMemoTests
         Assert.Equal(7, frm.DataGridView1.Rows.Count)
     End Sub
 
-    <Fact>
-    Public Sub Memos_EditedAtTheCursorAndInTheFileMemo_SavedAndReopened()
+    ''' <summary>A log picked through All Files may have another extension; its memos go beside it, not into it.</summary>
+    <Theory>
+    <InlineData("memo.clg")>
+    <InlineData("memo.dat")>
+    Public Sub Memos_EditedAtTheCursorAndInTheFileMemo_SavedAndReopened(ByVal name As String)
         Dim frm As Form1 = LoadedForm1()
-        Dim file As String = MakeClg("memo.clg", 5)
+        Dim file As String = MakeClg(name, 5)
         IO.File.WriteAllText(MemoFile(file), "2024/01/01 00:01:00,door opened" & vbLf)
         CallPrivate(frm, "OpenLogFile", file)
 

@@ -42,9 +42,9 @@ Friend Module TestSupport
         Return file
     End Function
 
-    ''' <summary>The memo file beside a log: its file name lowercased, with "m" before .clg.</summary>
+    ''' <summary>The memo file beside a log: its file name lowercased, with "m" before the extension.</summary>
     Friend Function MemoFile(ByVal log As String) As String
-        Return Path.Combine(Path.GetDirectoryName(log), Path.GetFileName(log).ToLower.Replace(".clg", "m.clg"))
+        Return Path.Combine(Path.GetDirectoryName(log), Path.GetFileNameWithoutExtension(log).ToLower & "m" & Path.GetExtension(log).ToLower)
     End Function
 
     ''' <summary>Calls a member of the program that only its own handlers reach.</summary>
