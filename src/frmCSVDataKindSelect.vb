@@ -337,12 +337,12 @@ Public Class frmCSVDataKindSelect
             End If
         Next i
 
-        ' Duplicates are checked only among the newly chosen kinds, by list position, not against
-        ' kinds already known from the file.
+        ' Each newly chosen kind, by list position, is checked against the kind of every other row,
+        ' newly chosen or already known from the file.
         For i = 0 To k - 1
-            For j = 0 To k - 1
-                If i <> j Then
-                    If Par(i) = Par(j) Then
+            For j = 0 To ItemCnt - 1
+                If ParRow(i) <> j Then
+                    If Par(i) = cbx_DataKinds(j).SelectedIndex Then
                         MessageBox.Show(MsgStrAdjustment("データ種別が重複しています。"), rm.getString("TAITL"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         cbx_DataKinds(ParRow(i)).Focus()
                         Exit Function
