@@ -725,6 +725,7 @@ Public Class frmMergeLog
 
     Catch oException As Exception
       'エラーが発生した時はエラーの内容を表示する
+      Form2.Hide()
       MessageBox.Show(oException.Message, "ERROR")
     End Try
   End Sub
@@ -848,8 +849,8 @@ Public Class frmMergeLog
       Form2.ProgressBar1.Value = 100
 
     Catch oException As Exception
-      'エラーが発生した時はエラーの内容を表示する
-      MessageBox.Show(oException.Message, "ERROR")
+      'エラーは呼び出し元が表示し、結合ファイルは書き込まない
+      Throw
     End Try
 
   End Sub

@@ -105,6 +105,22 @@ Public Class MergeAndMenuTests
     End Sub
 
     <Fact>
+    Public Sub Merge_ThatFailsPartWay_ReportsTheErrorAloneAndWritesNoFile()
+        LoadedForm1()
+        ' File 1's header ends at 00:10, after its last record (00:04), so none of its records lie in
+        ' the overlap with file 2 (00:06 on) and the scan for one runs past its end.
+        Dim file1 As String = MakeClg("m1.clg", 5)
+        Patch(file1, 140, T0 + 600)
+        Dim bytes() As Byte = Nothing
+        Dim log As List(Of String) = MergeFiles(file1, MakeClg("m2.clg", 10, t0:=T0 + 360), False, bytes)
+
+        ' The offered save name, then the error alone.
+        Assert.Equal(2, log.Count)
+        Assert.NotEqual(rm.GetString("M_MESSAGE"), log(1))
+        Assert.Null(bytes)
+    End Sub
+
+    <Fact>
     Public Sub HelpVersion_ShowsTheVersionTextsAndOkCloses()
         Dim frm As Form1 = LoadedForm1()
         Dim shown As String = Nothing
